@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DM_Track4 As UPB.LogInTrackBar
+    Friend WithEvents DM_Track3 As UPB.LogInTrackBar
+    Friend WithEvents DM_Track2 As UPB.LogInTrackBar
+    Friend WithEvents DM_Track1 As UPB.LogInTrackBar
+    Friend WithEvents LogInLabel45 As UPB.LogInLabel
+    Friend WithEvents LogInLabel44 As UPB.LogInLabel
+    Friend WithEvents LogInLabel43 As UPB.LogInLabel
+    Friend WithEvents LogInLabel42 As UPB.LogInLabel
+    Friend WithEvents LogInLabel41 As UPB.LogInLabel
+    Friend WithEvents LogInLabel40 As UPB.LogInLabel
+    Friend WithEvents Out1Label As System.Windows.Forms.TextBox
+    Friend WithEvents Out4Label As System.Windows.Forms.TextBox
+    Friend WithEvents Out3Label As System.Windows.Forms.TextBox
+    Friend WithEvents Out2Label As System.Windows.Forms.TextBox
+    Friend WithEvents DewBLabel As System.Windows.Forms.TextBox
+    Friend WithEvents DewALabel As System.Windows.Forms.TextBox
+    Friend WithEvents DewCLabel As System.Windows.Forms.TextBox
+    Friend WithEvents PollWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents output1icon As System.Windows.Forms.PictureBox
+    Friend WithEvents output4icon As System.Windows.Forms.PictureBox
+    Friend WithEvents output3icon As System.Windows.Forms.PictureBox
+    Friend WithEvents output2icon As System.Windows.Forms.PictureBox
+    Friend WithEvents LogInGroupBox2 As UPB.LogInGroupBox
+    Friend WithEvents upb_firmware_label As UPB.LogInLabel
+    Friend WithEvents upb_version_label As UPB.LogInLabel
+    Friend WithEvents uptimeLabel As UPB.LogInLabel
+    Friend WithEvents LogInGroupBox1 As UPB.LogInGroupBox
+    Friend WithEvents ConnectButton As UPB.LogInButton
+    Friend WithEvents LogInLabel29 As UPB.LogInLabel
+    Friend WithEvents BTComboBox As UPB.LogInComboBox
+    Friend WithEvents LogInSeperator10 As UPB.LogInSeperator
+    Friend WithEvents LogInLabel3 As UPB.LogInLabel
+    Friend WithEvents LogInSeperator11 As UPB.LogInSeperator
+    Friend WithEvents PerInfoLabel As UPB.LogInLabel
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Data2Txt As System.Windows.Forms.TextBox
+    Friend WithEvents Data5Txt As System.Windows.Forms.TextBox
+    Friend WithEvents Data3Txt As System.Windows.Forms.TextBox
+    Friend WithEvents Data1Txt As System.Windows.Forms.TextBox
+    Friend WithEvents Data6Txt As System.Windows.Forms.TextBox
+    Friend WithEvents Data4Txt As System.Windows.Forms.TextBox
+    Friend WithEvents LogInButton1 As UPB.LogInButton
+    Friend WithEvents dbg As System.Windows.Forms.TabPage
+    Friend WithEvents lbConnections As System.Windows.Forms.ListBox
+    Friend WithEvents LogInButton2 As UPB.LogInButton
+    Friend WithEvents DebugStripMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LogInButton3 As UPB.LogInButton
+    Friend WithEvents xs_groupbox As UPB.LogInGroupBox
+    Friend WithEvents LogInLabel13 As UPB.LogInLabel
+End Class
