@@ -348,13 +348,13 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            tis = 0
+            a = 0
             motor_slew_btn.Value = 0
             motor_newpos = True
             motor_curr_val = System.Convert.ToInt32(focus_pos_label.Text)
             motor_new_val = step_goto.Value
-            ' tis holds the signed distance of the slew, e.g. going from 1000 to 1500 gives 500.
-            tis = motor_new_val - motor_curr_val
+            ' a holds the signed distance of the slew, e.g. going from 1000 to 1500 gives 500.
+            a = motor_new_val - motor_curr_val
             motor_run_label.Text = "RUNNING"
             isMovingPic.Visible = True
             motor_run_label.ForeColor = Color.Red
@@ -473,6 +473,8 @@ Partial Public Class Form1
 
         End Try
     End Sub
+
+    Public Delegate Sub DelegateInvoke()
 
     Public Sub SetFocusPos(stringValue As String)
         ' BeginInvoke queues the update on the UI thread without waiting, so this can be called

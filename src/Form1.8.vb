@@ -351,7 +351,8 @@ Partial Public Class Form1
 
     Private Sub log_messages(ByVal Command As String)
         ' Every command handled below must carry a value after ":", because tempString(1) is read
-        ' without checking how many parts the split produced.
+        ' without checking how many parts the split produced. The P8 and PD status queries carry
+        ' none, so those two branches take only commands with a ":".
         Dim tempString() As String = Command.Split(":"c)
         Dim Devicestring As String
         ' Only the P1-P4, P8, U and PZ branches set a colour. Dew, SG, SM and PD lines take
@@ -364,7 +365,7 @@ Partial Public Class Form1
             LogBox.AppendText(Date.Now & " " & "Port change: " & Devicestring & "->" & tempString(1))
             LogBox.AppendText(Environment.NewLine)
 
-        ElseIf Command.StartsWith("P8") Then
+        ElseIf Command.StartsWith("P8:") Then
 
             LogBox.SelectionColor = Color.Yellow
             LogBox.AppendText(Date.Now & " " & "Adjustable Port Voltage Select: ->" & tempString(1) & "V")
@@ -399,7 +400,7 @@ Partial Public Class Form1
 
             LogBox.AppendText(Date.Now & " " & "Global Enable/Disable 4x12V & Dew Heater Ports ->" & Devicestring)
             LogBox.AppendText(Environment.NewLine)
-        ElseIf Command.StartsWith("PD") Then
+        ElseIf Command.StartsWith("PD:") Then
             ' Only codes 0 to 7 are described. Any other value leaves Devicestring empty, and the
             ' line ends after "->".
             If tempString(1) = "0" Then Devicestring = "Disabled"

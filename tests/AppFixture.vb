@@ -1,0 +1,200 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's main window the way My.Application does (the default instance of Form1, on
+''' a UI thread of its own with a message loop), answers the modal boxes the handlers open, and
+''' starts the power box stand-in on COM7 in the working directory.
+''' </summary>
+Public Class AppFixture
+    Implements IDisposable
+
+    Public Form As UPB.Form1
+    Private ReadOnly uiThread As Thread
+    Private device As Process
+
+    ''' <summary>Texts of the message boxes answered so far.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The button pressed on a Yes/No box.</summary>
+    Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>What an frmPrompt gets typed into it; Nothing presses Cancel.</summary>
+    Public PromptAnswer As String
+
+    Public Sub New()
+        Try
+            DeleteSetting("Pegasus")
+        Catch
+        End Try
+        Dim shown As New ManualResetEvent(False)
+        uiThread = New Thread(Sub()
+                                  Form = UPB.My.MyProject.Forms.Form1
+                                  AddHandler Form.Shown, Sub() shown.Set()
+                                  Dim answering As New Windows.Forms.Timer With {.Interval = 100}
+                                  AddHandler answering.Tick, AddressOf AnswerDialogs
+                                  answering.Start()
+                                  Application.Run(Form)
+                              End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        If Not shown.WaitOne(60000) Then Throw New TimeoutException("Form1 was not shown")
+    End Sub
+
+    ''' <summary>Runs code on the UI thread and hands back its result.</summary>
+    Public Function Ui(Of T)(ByVal work As Func(Of T)) As T
+        Return CType(Form.Invoke(work), T)
+    End Function
+
+    Public Sub Ui(ByVal work As Action)
+        Form.Invoke(work)
+    End Sub
+
+    ''' <summary>A user's click: the control's own OnClick, which raises Click.</summary>
+    Public Sub Click(ByVal control As Control)
+        Ui(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>Calls one of the form's private handlers on the UI thread.</summary>
+    Public Function Invoke(ByVal name As String, ParamArray args() As Object) As Object
+        Dim handler As MethodInfo = GetType(UPB.Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return Ui(Function() handler.Invoke(Form, args))
+    End Function
+
+    Public Function Field(ByVal name As String) As Object
+        Dim info As FieldInfo = GetType(UPB.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return info.GetValue(Form)
+    End Function
+
+    ''' <summary>Waits until the condition holds, checking it on the UI thread.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20, Optional ByVal what As String = "condition")
+        Dim deadline As Date = Date.Now.AddSeconds(seconds)
+        While Not Ui(condition)
+            If Date.Now > deadline Then Throw New TimeoutException("Timed out waiting for " & what)
+            Thread.Sleep(100)
+        End While
+    End Sub
+
+    Public Function WaitForMessage(ByVal text As String, Optional ByVal seconds As Integer = 20) As String
+        Dim deadline As Date = Date.Now.AddSeconds(seconds)
+        Do
+            SyncLock Messages
+                Dim found As String = Messages.FirstOrDefault(Function(m) m.Contains(text))
+                If found IsNot Nothing Then Return found
+            End SyncLock
+            If Date.Now > deadline Then Throw New TimeoutException("No message box saying " & text & "; seen: " & String.Join(" | ", Messages))
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not open.Visible OrElse open.Tag Is "answered" Then Continue For
+            If open.GetType().Name = "MessageBoxForm" Then
+                open.Tag = "answered"
+                Dim kind As Type = open.GetType()
+                Dim text As String = CStr(kind.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open))
+                SyncLock Messages
+                    Messages.Add(open.Text & ": " & text)
+                End SyncLock
+                Dim buttons() As Button = CType(kind.GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open), Button())
+                Dim press As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.DialogResult = Answer)
+                If press Is Nothing Then press = buttons.First(Function(b) b IsNot Nothing)
+                open.BeginInvoke(New Action(AddressOf press.PerformClick))
+            ElseIf TypeOf open Is UPB.frmPrompt Then
+                open.Tag = "answered"
+                Dim prompt As UPB.frmPrompt = CType(open, UPB.frmPrompt)
+                Dim typed As String = PromptAnswer
+                open.BeginInvoke(New Action(Sub()
+                                                If typed Is Nothing Then
+                                                    prompt.DialogResult = DialogResult.Cancel
+                                                Else
+                                                    prompt.PromptBox.Text = typed
+                                                    prompt.DialogResult = DialogResult.OK
+                                                End If
+                                            End Sub))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts the power box stand-in on COM7 with the given options and waits until it is
+    ''' registered and answering.
+    ''' </summary>
+    Public Sub StartDevice(ParamArray options() As String)
+        StopDevice()
+        Dim script As String = Path.Combine(RepoRoot(), "stubs", "device.sh")
+        Dim start As New ProcessStartInfo("bash", """" & script & """ COM7 " & String.Join(" ", options))
+        start.UseShellExecute = False
+        start.WorkingDirectory = Environment.CurrentDirectory
+        device = Process.Start(start)
+        Dim deadline As Date = Date.Now.AddSeconds(30)
+        While Not File.Exists(Path.Combine(Environment.CurrentDirectory, "COM7"))
+            If Date.Now > deadline Then Throw New TimeoutException("The device stand-in did not start")
+            Thread.Sleep(100)
+        End While
+        Thread.Sleep(500)
+    End Sub
+
+    Public Sub StopDevice()
+        If device IsNot Nothing AndAlso Not device.HasExited Then
+            Process.Start("kill", "-TERM " & device.Id).WaitForExit()
+            device.WaitForExit(10000)
+        End If
+        device = Nothing
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        While File.Exists(Path.Combine(Environment.CurrentDirectory, "COM7")) AndAlso Date.Now < deadline
+            Thread.Sleep(100)
+        End While
+    End Sub
+
+    ''' <summary>Starts the stand-in, connects through the Device combo and waits for a poll pass.</summary>
+    Public Sub Connect(ParamArray options() As String)
+        Disconnect()
+        StartDevice(options)
+        Ui(Sub()
+               Form.BTComboBox.Items.Clear()
+               Form.BTComboBox.Items.Add("UPB2COM7 (COM7)")
+               Form.BTComboBox.SelectedIndex = 0
+           End Sub)
+        Click(Form.ConnectButton)
+        WaitFor(Function() Form.StatusBar1.Text = "Connected" AndAlso Form.txtboxVoltage.Text <> "", 30, "the first poll pass")
+    End Sub
+
+    Public Sub Disconnect()
+        If CBool(Field("isConnected")) Then Click(Form.ConnectButton)
+        Dim worker As ComponentModel.BackgroundWorker = Form.PollWorker
+        WaitFor(Function() Not worker.IsBusy, 30, "the poll loop to stop")
+        StopDevice()
+        SyncLock Messages
+            Messages.Clear()
+        End SyncLock
+        Answer = DialogResult.Yes
+    End Sub
+
+    ''' <summary>One status line of the device, through the program's own CommandString.</summary>
+    Public Function Status(ByVal command As String) As String
+        Return Form.CommandString(command).Replace(vbCr, "")
+    End Function
+
+    Public Shared Function RepoRoot() As String
+        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(folder, "stubs", "device.sh"))
+            folder = Path.GetDirectoryName(folder.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Return folder
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Disconnect()
+        Catch
+        End Try
+    End Sub
+
+End Class
+
+<CollectionDefinition("app")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of AppFixture)
+End Class
