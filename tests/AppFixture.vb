@@ -177,6 +177,17 @@ Public Class AppFixture
         Return Form.CommandString(command).Replace(vbCr, "")
     End Function
 
+    ''' <summary>Field n of the device's PA line (1 volts ... 7 outputs, 8 USB, 9-11 dew, 12 auto-dew).</summary>
+    Public Function PA(ByVal index As Integer) As String
+        Return Status("PA").Split(":"c)(index)
+    End Function
+
+    ''' <summary>Waits for the next pass of the live status loop.</summary>
+    Public Sub NextPoll()
+        Dim points As Integer = Ui(Function() Form.ChartVolt.Series(0).Points.Count)
+        WaitFor(Function() Form.ChartVolt.Series(0).Points.Count > points, 20, "the next poll pass")
+    End Sub
+
     Public Shared Function RepoRoot() As String
         Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
         While Not File.Exists(Path.Combine(folder, "stubs", "device.sh"))
