@@ -1,34 +1,41 @@
 Imports System.ComponentModel
-Imports System.Globalization
 Imports System.Threading
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The live status loop that connect_to_powerbox starts and disconnect() cancels. About once a
+    ''' The live status loop that connect_to_powerbox starts and disconnect() cancels: about once a
     ''' second it reads the status lines and shows them; the first pass after a connect also reads
-    ''' the stored settings and brings the controls back to life. Controls are set directly, which
-    ''' Form1_Load allows by clearing CheckForIllegalCrossThreadCalls.
+    ''' the stored settings and brings the controls back to life.
     ''' </summary>
     Private Sub PollWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles PollWorker.DoWork
-        ' Replies use a dot as decimal separator whatever the system culture.
-        Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         Do Until PollWorker.CancellationPending
+            ' Each pass runs on the UI thread: under Mono, drawing and text layout from a second
+            ' thread corrupt its X11 and GDI+ state, which Windows tolerates.
             Try
-                If JustConnected Then
-                    JustConnected = False
-                    connected_setup()
-                End If
-            Catch ex As Exception
-            End Try
-            Try
-                poll_status()
+                Me.Invoke(New DelegateInvoke(AddressOf poll_pass))
             Catch ex As Exception
             End Try
             Thread.Sleep(1000)
         Loop
         e.Cancel = True
+    End Sub
+
+    Private Sub poll_pass()
+        ' A pass queued before a disconnect finds the port closed.
+        If PollWorker.CancellationPending Then Exit Sub
+        Try
+            If JustConnected Then
+                JustConnected = False
+                connected_setup()
+            End If
+        Catch ex As Exception
+        End Try
+        Try
+            poll_status()
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
@@ -121,9 +128,21 @@ Partial Public Class Form1
         temp_volt_selector = RegVoltCombo.Items.IndexOf(CStr(CInt(vreg(1))))
         RegVoltCombo.SelectedIndex = temp_volt_selector
 
-        ' The combo index is the PD mode, and AutoDewSet_Click sets the box, labels and sliders.
-        AutoDewCombo.SelectedIndex = CInt(status_value("PD"))
-        AutoDewSet_Click(Me, EventArgs.Empty)
+        ' The combo index is the PD mode (0 off, 1 A+B+C, 2 A, 3 B, 4 C, 5 A+B, 6 A+C, 7 B+C); a
+        ' channel under auto-dew has its label in SkyBlue and its manual controls disabled.
+        Dim mode As Integer = CInt(status_value("PD"))
+        AutoDewCombo.SelectedIndex = mode
+        AutoDewBox.Visible = mode > 0
+        Dim dewlabels() As TextBox = {DewALabel, DewBLabel, DewCLabel}
+        Dim sliders() As LogInTrackBar = {DewTrackBar1, DewTrackBar2, DewTrackBar3}
+        Dim numbers() As LogInNumeric = {DewNum1, DewNum2, DewNum3}
+        Dim auto() As String = {"1256", "1357", "1467"}
+        For i As Integer = 0 To 2
+            Dim automatic As Boolean = auto(i).Contains(CStr(mode))
+            dewlabels(i).ForeColor = If(automatic, Color.SkyBlue, Color.White)
+            sliders(i).Enabled = Not automatic
+            numbers(i).Enabled = Not automatic
+        Next
 
         ' A stored LED choice is sent to the board; without one, the board's own state is shown.
         Dim led As String = GetSetting("Pegasus", instance, "led", "")

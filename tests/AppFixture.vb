@@ -52,11 +52,13 @@ Public Class AppFixture
 
     ''' <summary>A user's click: the control's own OnClick, which raises Click.</summary>
     Public Sub Click(ByVal control As Control)
+        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " click " & control.Name & vbLf)
         Ui(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty}))
     End Sub
 
     ''' <summary>Calls one of the form's private handlers on the UI thread.</summary>
     Public Function Invoke(ByVal name As String, ParamArray args() As Object) As Object
+        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " invoke " & name & vbLf)
         Dim handler As MethodInfo = GetType(UPB.Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Return Ui(Function() handler.Invoke(Form, args))
     End Function
@@ -89,7 +91,7 @@ Public Class AppFixture
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not open.Visible OrElse open.Tag Is "answered" Then Continue For
+            If open.IsDisposed OrElse Not open.Visible OrElse open.Tag Is "answered" Then Continue For
             If open.GetType().Name = "MessageBoxForm" Then
                 open.Tag = "answered"
                 Dim kind As Type = open.GetType()
@@ -97,10 +99,9 @@ Public Class AppFixture
                 SyncLock Messages
                     Messages.Add(open.Text & ": " & text)
                 End SyncLock
-                Dim buttons() As Button = CType(kind.GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open), Button())
-                Dim press As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.DialogResult = Answer)
-                If press Is Nothing Then press = buttons.First(Function(b) b IsNot Nothing)
-                open.BeginInvoke(New Action(AddressOf press.PerformClick))
+                Dim result As DialogResult = Answer
+                If CType(kind.GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open), MessageBoxButtons) = MessageBoxButtons.OK Then result = DialogResult.OK
+                open.BeginInvoke(New Action(Sub() open.DialogResult = result))
             ElseIf TypeOf open Is UPB.frmPrompt Then
                 open.Tag = "answered"
                 Dim prompt As UPB.frmPrompt = CType(open, UPB.frmPrompt)
@@ -150,6 +151,7 @@ Public Class AppFixture
 
     ''' <summary>Starts the stand-in, connects through the Device combo and waits for a poll pass.</summary>
     Public Sub Connect(ParamArray options() As String)
+        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " connect " & String.Join(" ", options) & vbLf)
         Disconnect()
         StartDevice(options)
         Ui(Sub()
@@ -157,6 +159,15 @@ Public Class AppFixture
                Form.BTComboBox.Items.Add("UPB2COM7 (COM7)")
                Form.BTComboBox.SelectedIndex = 0
            End Sub)
+        Click(Form.ConnectButton)
+        WaitFor(Function() Form.StatusBar1.Text = "Connected" AndAlso Form.txtboxVoltage.Text <> "", 30, "the first poll pass")
+    End Sub
+
+    ''' <summary>Disconnect and Connect again with the same device running.</summary>
+    Public Sub Reconnect()
+        Click(Form.ConnectButton)
+        Dim worker As ComponentModel.BackgroundWorker = Form.PollWorker
+        WaitFor(Function() Not worker.IsBusy, 30, "the poll loop to stop")
         Click(Form.ConnectButton)
         WaitFor(Function() Form.StatusBar1.Text = "Connected" AndAlso Form.txtboxVoltage.Text <> "", 30, "the first poll pass")
     End Sub
@@ -174,7 +185,7 @@ Public Class AppFixture
 
     ''' <summary>One status line of the device, through the program's own CommandString.</summary>
     Public Function Status(ByVal command As String) As String
-        Return Form.CommandString(command).Replace(vbCr, "")
+        Return Ui(Function() Form.CommandString(command)).Replace(vbCr, "")
     End Function
 
     ''' <summary>Field n of the device's PA line (1 volts ... 7 outputs, 8 USB, 9-11 dew, 12 auto-dew).</summary>
