@@ -27,18 +27,25 @@ Public Class AppFixture
         Catch
         End Try
         Dim shown As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         uiThread = New Thread(Sub()
-                                  Form = UPB.My.MyProject.Forms.Form1
-                                  AddHandler Form.Shown, Sub() shown.Set()
-                                  Dim answering As New Windows.Forms.Timer With {.Interval = 100}
-                                  AddHandler answering.Tick, AddressOf AnswerDialogs
-                                  answering.Start()
-                                  Application.Run(Form)
+                                  Try
+                                      Form = UPB.My.MyProject.Forms.Form1
+                                      AddHandler Form.Shown, Sub() shown.Set()
+                                      Dim answering As New Windows.Forms.Timer With {.Interval = 100}
+                                      AddHandler answering.Tick, AddressOf AnswerDialogs
+                                      answering.Start()
+                                      Application.Run(Form)
+                                  Catch ex As Exception
+                                      failure = ex
+                                      shown.Set()
+                                  End Try
                               End Sub)
         uiThread.SetApartmentState(ApartmentState.STA)
         uiThread.IsBackground = True
         uiThread.Start()
         If Not shown.WaitOne(60000) Then Throw New TimeoutException("Form1 was not shown")
+        If failure IsNot Nothing Then Throw New InvalidOperationException("Form1 did not start", failure)
     End Sub
 
     ''' <summary>Runs code on the UI thread and hands back its result.</summary>
@@ -163,6 +170,19 @@ Public Class AppFixture
         WaitFor(Function() Form.StatusBar1.Text = "Connected" AndAlso Form.txtboxVoltage.Text <> "", 30, "the first poll pass")
     End Sub
 
+    ''' <summary>Turns the debug tab's traffic log on or off from its menu item.</summary>
+    Public Sub Debug(ByVal shown As Boolean)
+        Ui(Sub() If Form.DebugStripMenu.Checked <> shown Then Form.DebugStripMenu.PerformClick())
+    End Sub
+
+    ''' <summary>The reply the debug traffic log shows for the last time a command was sent.</summary>
+    Public Function DebugReply(ByVal command As String) As String
+        Return Ui(Function()
+                      Dim lines As List(Of String) = Form.lbConnections.Items.Cast(Of Object).Select(Function(i) CStr(i).Replace(vbCr, "")).ToList()
+                      Return lines(lines.FindLastIndex(Function(l) l.StartsWith(command & "--> ")) + 1)
+                  End Function)
+    End Function
+
     ''' <summary>Disconnect and Connect again with the same device running.</summary>
     Public Sub Reconnect()
         Click(Form.ConnectButton)
@@ -181,6 +201,7 @@ Public Class AppFixture
             Messages.Clear()
         End SyncLock
         Answer = DialogResult.Yes
+        Debug(False)
     End Sub
 
     ''' <summary>One status line of the device, through the program's own CommandString.</summary>
