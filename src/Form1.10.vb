@@ -273,7 +273,8 @@ Partial Public Class Form1
         EnvSensorgrp.Invalidate()
         MHCGroup.Invalidate()
 
-        SetFocusPos(status_value("SP"))
+        Dim position As String = status_value("SP")
+        SetFocusPos(position)
         motor_run_status = CInt(status_value("SI"))
         If motor_run_status = 1 Then
             MotorMoveLabel("RUNNING")
@@ -284,6 +285,11 @@ Partial Public Class Form1
             motor_run_label.ForeColor = Color.DarkGray
             isMovingPic.Image = My.Resources.gear_static
         End If
+        ' The mini focus panel, when open, shows the same position and state.
+        For Each panel As focus_panel In Application.OpenForms.OfType(Of focus_panel)()
+            panel.focus_pos_label.Text = position
+            panel.motor_run_label.Text = If(motor_run_status = 1, "Motor is moving", "Motor is idle")
+        Next
 
         dchart = DateTime.Now
         ChartVolt.Series(0).Points.AddXY(dchart, volts)

@@ -465,7 +465,13 @@ Partial Public Class Form1
             tx_label.Text = tx_count
             rx_label.Text = rx_count
             txfail_label.Text = tx_failed
-            log_messages(Command)
+            ' The event log is written on the UI thread: under Mono a text box scrolled from the
+            ' UDP server's thread can deadlock its X11 driver.
+            If InvokeRequired Then
+                Invoke(New DelegateInvoke(Sub() log_messages(Command)))
+            Else
+                log_messages(Command)
+            End If
             notCon = 0
             Return line
         Catch

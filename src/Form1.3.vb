@@ -343,6 +343,13 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
         Try
+            ' The window goes back where Form1_FormClosing saved it; without a saved place the
+            ' designer's centring stays.
+            Location = New Point(CInt(GetSetting("Pegasus", instance, "loc_x", "")), CInt(GetSetting("Pegasus", instance, "loc_y", "")))
+            StartPosition = FormStartPosition.Manual
+        Catch ex As Exception
+        End Try
+        Try
             Data1Txt.Text = GetSetting("Pegasus", instance, "data1name", "")
             Data2Txt.Text = GetSetting("Pegasus", instance, "data2name", "")
             Data3Txt.Text = GetSetting("Pegasus", instance, "data3name", "")

@@ -59,13 +59,11 @@ Public Class AppFixture
 
     ''' <summary>A user's click: the control's own OnClick, which raises Click.</summary>
     Public Sub Click(ByVal control As Control)
-        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " click " & control.Name & vbLf)
         Ui(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty}))
     End Sub
 
     ''' <summary>Calls one of the form's private handlers on the UI thread.</summary>
     Public Function Invoke(ByVal name As String, ParamArray args() As Object) As Object
-        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " invoke " & name & vbLf)
         Dim handler As MethodInfo = GetType(UPB.Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Return Ui(Function() handler.Invoke(Form, args))
     End Function
@@ -158,7 +156,6 @@ Public Class AppFixture
 
     ''' <summary>Starts the stand-in, connects through the Device combo and waits for a poll pass.</summary>
     Public Sub Connect(ParamArray options() As String)
-        IO.File.AppendAllText("/tmp/upb-trace.log", Date.Now.ToString("HH:mm:ss.fff") & " connect " & String.Join(" ", options) & vbLf)
         Disconnect()
         StartDevice(options)
         Ui(Sub()

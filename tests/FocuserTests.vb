@@ -126,6 +126,8 @@ Public Class FocuserTests
         Dim steps As Integer = CInt(app.Ui(Function() panel.motor_step_plus_2.Text))
         app.Click(panel.motor_step_plus_2)
         WaitForPosition(steps)
+        app.NextPoll()
+        Assert.Equal({CStr(steps), "Motor is idle"}, app.Ui(Function() {panel.focus_pos_label.Text, panel.motor_run_label.Text}))
         app.Ui(Sub() panel.Close())
     End Sub
 
