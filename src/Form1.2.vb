@@ -167,6 +167,7 @@ Partial Public Class Form1
 
                     CommandString("XS:6")
                     Dim sendbuf = Encoding.ASCII.GetBytes("1")
+                    listener.Send(sendbuf, sendbuf.Length, groupEP)
 
                 ElseIf strData = "P#" Then
                     Dim sendbuf = Encoding.ASCII.GetBytes("UPB2_OK")

@@ -627,9 +627,13 @@ Partial Public Class Form1
     Private Sub DewNum2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewNum2.KeyPress, DewNum1.KeyPress
         Try
             If e.KeyChar = Chr(13) Then
-                ' Enter copies the numeric value to the track bar. A value outside the bar's range
-                ' throws and is ignored here.
-                DewTrackBar2.Value = DewNum2.Value
+                ' Enter copies the numeric value to its own track bar. A value outside the bar's
+                ' range throws and is ignored here.
+                If sender Is DewNum1 Then
+                    DewTrackBar1.Value = DewNum1.Value
+                Else
+                    DewTrackBar2.Value = DewNum2.Value
+                End If
             End If
         Catch
         End Try

@@ -19,6 +19,9 @@ Public Class DewTests
         app.Ui(Sub() app.Form.DewNum3.Value = 60)
         app.Invoke("DewNum3_KeyPress", app.Form.DewNum3, New KeyPressEventArgs(Chr(13)))
         Assert.Equal("60", app.PA(11))
+        app.Ui(Sub() app.Form.DewNum1.Value = 42)
+        app.Invoke("DewNum2_KeyPress", app.Form.DewNum1, New KeyPressEventArgs(Chr(13)))
+        Assert.Equal({"42", "80"}, {app.PA(9), app.PA(10)})
     End Sub
 
     <Fact>

@@ -69,5 +69,8 @@ Public Class UdpTests
         app.WaitFor(Function() app.Form.xs_focus_pos_label.Text.Trim() = "40", 30, "the XS move")
         Assert.Equal("40", Ask("XS:2"))
         Assert.Equal("0", Ask("XS:1"))
+        Assert.Equal("OK", Ask("XS:3#900"))
+        Assert.Equal("1", Ask("XS:6"))
+        Assert.Equal("XS:200#0", app.Status("XS:1"))
     End Sub
 End Class
