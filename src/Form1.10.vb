@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports System.Threading
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -9,7 +6,7 @@ Partial Public Class Form1
     ''' second it reads the status lines and shows them; the first pass after a connect also reads
     ''' the stored settings and brings the controls back to life.
     ''' </summary>
-    Private Sub PollWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles PollWorker.DoWork
+    Private Sub PollWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles PollWorker.DoWork
         Do Until PollWorker.CancellationPending
             ' Each pass runs on the UI thread: under Mono, drawing and text layout from a second
             ' thread corrupt its X11 and GDI+ state, which Windows tolerates.
@@ -17,7 +14,7 @@ Partial Public Class Form1
                 Me.Invoke(New DelegateInvoke(AddressOf poll_pass))
             Catch ex As Exception
             End Try
-            Thread.Sleep(1000)
+            System.Threading.Thread.Sleep(1000)
         Loop
         e.Cancel = True
     End Sub

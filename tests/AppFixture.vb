@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Threading
-
 ''' <summary>
 ''' Runs the program's main window the way My.Application does (the default instance of Form1, on
 ''' a UI thread of its own with a message loop), answers the modal boxes the handlers open, and

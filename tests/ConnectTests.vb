@@ -1,5 +1,3 @@
-Imports System.IO
-
 <Collection("app")>
 Public Class ConnectTests
     Private ReadOnly app As AppFixture

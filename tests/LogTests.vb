@@ -1,5 +1,3 @@
-Imports System.IO
-
 <Collection("app")>
 Public Class LogTests
     Private ReadOnly app As AppFixture

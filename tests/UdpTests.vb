@@ -1,7 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-
 <Collection("app")>
 Public Class UdpTests
     Private ReadOnly app As AppFixture

@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Threading
-
 <Collection("app")>
 Public Class WindowTests
     Private ReadOnly app As AppFixture

@@ -11,8 +11,6 @@
 ' likewise from AxisX. Adding or removing a point redraws the chart. SaveImage renders the same
 ' drawing into a bitmap of the control's size.
 
-Imports System.ComponentModel
-Imports System.Drawing.Drawing2D
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 

@@ -2,7 +2,6 @@
 ' shell): the ChartAreas, Series and Legends collections, written from their callers in src/
 ' (Add, and indexing by position or by name). A change makes the owning chart redraw.
 
-Imports System.Collections.ObjectModel
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 
