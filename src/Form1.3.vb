@@ -380,21 +380,19 @@ Partial Public Class Form1
 
 
         Try
-            Out1Label.Text = GetSetting("Pegasus", instance, "Out1Name", "")
-            Out2Label.Text = GetSetting("Pegasus", instance, "Out2Name", "")
-            Out3Label.Text = GetSetting("Pegasus", instance, "Out3Name", "")
-            Out4Label.Text = GetSetting("Pegasus", instance, "Out4Name", "")
+            Out1Label.Text = GetSetting("Pegasus", instance, "out1name", "")
+            Out2Label.Text = GetSetting("Pegasus", instance, "out2name", "")
+            Out3Label.Text = GetSetting("Pegasus", instance, "out3name", "")
+            Out4Label.Text = GetSetting("Pegasus", instance, "out4name", "")
 
-            ' Registry value names are case-insensitive, so the lowercase dewAname checks below
-            ' read the same entries as DewAName.
-            DewALabel.Text = GetSetting("Pegasus", instance, "DewAName", "")
-            DewBLabel.Text = GetSetting("Pegasus", instance, "DewBName", "")
-            DewCLabel.Text = GetSetting("Pegasus", instance, "DewCName", "")
+            DewALabel.Text = GetSetting("Pegasus", instance, "dewAname", "")
+            DewBLabel.Text = GetSetting("Pegasus", instance, "dewBname", "")
+            DewCLabel.Text = GetSetting("Pegasus", instance, "dewCname", "")
 
-            If GetSetting("Pegasus", instance, "Out1Name", "") = Nothing Then Out1Label.Text = "Output 1"
-            If GetSetting("Pegasus", instance, "Out2Name", "") = Nothing Then Out2Label.Text = "Output 2"
-            If GetSetting("Pegasus", instance, "Out3Name", "") = Nothing Then Out3Label.Text = "Output 3"
-            If GetSetting("Pegasus", instance, "Out4Name", "") = Nothing Then Out4Label.Text = "Output 4"
+            If GetSetting("Pegasus", instance, "out1name", "") = Nothing Then Out1Label.Text = "Output 1"
+            If GetSetting("Pegasus", instance, "out2name", "") = Nothing Then Out2Label.Text = "Output 2"
+            If GetSetting("Pegasus", instance, "out3name", "") = Nothing Then Out3Label.Text = "Output 3"
+            If GetSetting("Pegasus", instance, "out4name", "") = Nothing Then Out4Label.Text = "Output 4"
             If GetSetting("Pegasus", instance, "dewAname", "") = Nothing Then DewALabel.Text = "Dew A"
             If GetSetting("Pegasus", instance, "dewBname", "") = Nothing Then DewBLabel.Text = "Dew B"
             If GetSetting("Pegasus", instance, "dewCname", "") = Nothing Then DewCLabel.Text = "Dew C"

@@ -23,4 +23,18 @@ Public Class StartTests
         app.Disconnect()
         Assert.Equal("Not connected", app.Ui(Function() app.Form.StatusBar1.Text))
     End Sub
+
+    <Fact>
+    Public Sub RenamedOutputAndDewHeaterAreShownAfterAStart()
+        SaveSetting("Pegasus", "UPBv2", "autoconnect", "0")
+        SaveSetting("Pegasus", "UPBv2", "out1name", "Scope")
+        SaveSetting("Pegasus", "UPBv2", "dewAname", "Main")
+        Dim names() As String = app.Ui(Function()
+                                           Using started As New UPB.Form1()
+                                               started.Show()
+                                               Return {started.Out1Label.Text, started.DewALabel.Text, started.Out2Label.Text}
+                                           End Using
+                                       End Function)
+        Assert.Equal({"Scope", "Main", "Output 2"}, names)
+    End Sub
 End Class
