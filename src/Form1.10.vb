@@ -235,13 +235,16 @@ Partial Public Class Form1
             End If
         Next
         WarnBox.Visible = OCStatus.Contains("1")
-        voltBox.Visible = volts < 11
-        If voltBox.Visible Then
+        ' Decided from the readings: a box on a tab that is not showing reads Visible False.
+        Dim lowVolts As Boolean = volts < 11
+        voltBox.Visible = lowVolts
+        If lowVolts Then
             WarnLog("Low input voltage: " & volts & "V")
             warned = True
         End If
-        HumBox.Visible = rh > 80
-        If HumBox.Visible Then
+        Dim highHumidity As Boolean = rh > 80
+        HumBox.Visible = highHumidity
+        If highHumidity Then
             WarnLog("High humidity: " & rh & "%")
             warned = True
         End If

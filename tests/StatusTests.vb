@@ -54,10 +54,13 @@ Public Class StatusTests
 
     <Fact>
     Public Sub WarningsShowAndAreLogged()
+        ' The warnings are logged whichever tab is showing.
+        app.Ui(Sub() app.Form.LogInTabControl1.SelectedTab = app.Form.log)
         app.Connect("--volts", "10.5", "--humidity", "92", "--overcurrent", "2")
         app.NextPoll()
-        Assert.True(app.Ui(Function() app.Form.voltBox.Visible AndAlso app.Form.HumBox.Visible AndAlso app.Form.WarnBox.Visible))
         Dim log As String = app.Ui(Function() app.Form.LogBox.Text)
+        app.Ui(Sub() app.Form.LogInTabControl1.SelectedTab = app.Form.power)
+        Assert.True(app.Ui(Function() app.Form.voltBox.Visible AndAlso app.Form.HumBox.Visible AndAlso app.Form.WarnBox.Visible))
         Assert.Contains("Low input voltage: 10.5V", log)
         Assert.Contains("High humidity: 92%", log)
         Assert.Contains("Overcurrent on Output 2", log)
