@@ -1,5 +1,17 @@
 Public Class Form_Timer
 
+    ' The time left to the set second at Start or at the last tick.
+    Private last_remaining As TimeSpan
+
+    ''' <summary>
+    ''' The time left to the set time of day, counting to the next day when it has passed.
+    ''' SetTime.Value carries today's date, but TimeOfDay has none, so both are reduced to a time
+    ''' of day.
+    ''' </summary>
+    Private Function remaining_time() As TimeSpan
+        Return TimeSpan.FromSeconds(((CDate(SetTime.Value.ToString("HH:mm:ss")) - TimeOfDay).TotalSeconds + 86400) Mod 86400)
+    End Function
+
     Private Sub LogInButton1_Click(sender As System.Object, e As System.EventArgs) Handles TimerButton.Click
         If TimerShutdown.Enabled = True Then
             TimerShutdown.Enabled = False
@@ -15,6 +27,7 @@ Public Class Form_Timer
             Form1.clockBox.Visible = True
             TimerButton.BaseColour = Color.IndianRed
             TimerButton.HoverColour = Color.IndianRed
+            last_remaining = remaining_time()
             TimerShutdown.Enabled = True
 
         End If
@@ -38,11 +51,13 @@ Public Class Form_Timer
 
         Form1.ToolTip1.SetToolTip(Form1.clockBox, RemainLabel.Text)
 
-        ' SetTime.Value carries today's date, but TimeOfDay has none, so both are reduced to a
-        ' time of day before comparing. The match is exact to the second and ticks come about once
-        ' a second, so a tick that skips the target second fires nothing until that time the next
-        ' day.
-        If CDate(SetTime.Value.ToString("HH:mm:ss")) = TimeOfDay Then
+        ' Fires on the tick at the set second or, when a late tick skipped that second, on the
+        ' first tick after it: the time left then grows instead of shrinking. A time already
+        ' passed at Start waits for the next day.
+        Dim remaining As TimeSpan = remaining_time()
+        Dim passed As Boolean = remaining > last_remaining
+        last_remaining = remaining
+        If remaining = TimeSpan.Zero Or passed Then
             If (Out1Check.Checked) Then
                 Form1.CommandString("P1:0", False)
                 Form1.OnOffSwitch1.Toggled = LogInOnOffSwitch.Toggles.NotToggled

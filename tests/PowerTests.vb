@@ -93,19 +93,18 @@ Public Class PowerTests
         app.Ui(Sub() app.Form.ShutTimerButton.PerformClick())
         Dim timer As UPB.Form_Timer = app.Ui(Function() UPB.My.MyProject.Forms.Form_Timer)
         app.Ui(Sub() timer.Out1Check.Checked = True)
-        ' The timer matches the set second exactly, once a second; a late tick can miss it, and
-        ' then the user starts it again.
-        For attempt As Integer = 1 To 3
-            app.Ui(Sub() timer.SetTime.Value = Date.Now.AddSeconds(3))
-            app.Click(timer.TimerButton)
-            Assert.True(app.Ui(Function() app.Form.clockBox.Visible))
-            Try
-                app.WaitFor(Function() timer.TimerButton.Text = "Start Timer", 6, "the timer to fire")
-                Exit For
-            Catch ex As TimeoutException When attempt < 3
-                app.Click(timer.TimerButton)
-            End Try
-        Next
+        ' A time already passed at Start means the next day.
+        app.Ui(Sub() timer.SetTime.Value = Date.Now.AddSeconds(-2))
+        app.Click(timer.TimerButton)
+        Thread.Sleep(2500)
+        Assert.Equal("Cancel Timer", app.Ui(Function() timer.TimerButton.Text))
+        app.Click(timer.TimerButton)
+        app.Ui(Sub() timer.SetTime.Value = Date.Now.AddSeconds(2))
+        app.Click(timer.TimerButton)
+        Assert.True(app.Ui(Function() app.Form.clockBox.Visible))
+        ' A slow moment holds every tick back past the set second.
+        app.Ui(Sub() Thread.Sleep(3500))
+        app.WaitFor(Function() timer.TimerButton.Text = "Start Timer", 5, "the timer to fire")
         Assert.Equal("0100", app.PA(7))
         Assert.False(app.Ui(Function() app.Form.clockBox.Visible))
         app.Ui(Sub() timer.Close())
