@@ -458,6 +458,7 @@ Partial Public Class Form1
             Next
             ' The file name has minute resolution and append is False, so a second export within
             ' the same minute overwrites the first. Any failure is swallowed without a message.
+            My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro")
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro\" & instance & "debug-" & Date.Now.ToString("yyyy_MM_dd_HH_mm") & ".txt", logString.ToString(), False)
             MsgBox("Debug output exported to:" & My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro\" & instance & "debug-" & Date.Now.ToString("yyyy_MM_dd_HH_mm") & ".txt", MsgBoxStyle.Information, "Exported to file")
         Catch ex As Exception

@@ -37,10 +37,8 @@ Public Class LogTests
         Assert.True(CInt(app.Ui(Function() app.Form.tx_label.Text)) > 10)
         Assert.Equal("0", app.Ui(Function() app.Form.txfail_label.Text))
 
-        Directory.CreateDirectory(exports)
-        For Each old As String In Directory.GetFiles(exports, "UPBv2debug-*.txt")
-            File.Delete(old)
-        Next
+        ' A new profile: nothing has made the export folder yet.
+        If Directory.Exists(exports) Then Directory.Delete(exports, True)
         app.Click(app.Form.LogInButton3)
         app.WaitForMessage("Debug output exported to:")
         Dim exported As String = Directory.GetFiles(exports, "UPBv2debug-*.txt").Single()
