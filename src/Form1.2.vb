@@ -83,14 +83,16 @@ Partial Public Class Form1
                                                            DEVPKEY_Device_BusReportedDeviceDesc, _
                                                            propertyRegDataType, _
                                                            propertyBuffer, _
-                                                           2048, _
+                                                           260 * Marshal.SystemDefaultCharSize, _
                                                            iLen, _
                                                            0)
 
                     Dim dName3 As String = Encoding.Unicode.GetString(buffer3, 0, iLen)
-                    Dim dName2 As String = Marshal.PtrToStringUni(propertyBuffer)
+                    Dim dName2 As String = If(isValid, Marshal.PtrToStringUni(propertyBuffer), "")
+                    Marshal.FreeHGlobal(propertyBuffer)
 
                     If (dName.StartsWith("USB\VID_0403&PID_6015") And dName2.StartsWith("UPBv2")) Then
+                        SetupDiDestroyDeviceInfoList(lpInfoSet)
                         Return dName2
                     End If
                 End If
@@ -109,8 +111,9 @@ Partial Public Class Form1
         System.Threading.Thread.CurrentThread.CurrentUICulture = CultureInfo.InvariantCulture
         System.Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
 
+        Dim listener As UdpClient = Nothing
         Try
-            Dim listener As New UdpClient(New IPEndPoint(IPAddress.Loopback, udp_port))
+            listener = New UdpClient(New IPEndPoint(IPAddress.Loopback, udp_port))
             listener.Client.SendTimeout = 2000
             While isConnected
                 Dim groupEP As New IPEndPoint(IPAddress.Loopback, udp_port)
@@ -415,8 +418,10 @@ Partial Public Class Form1
                     listener.Send(sendbuf, sendbuf.Length, groupEP)
                 End If
             End While
-            listener.Close()
         Catch e As Exception
+        Finally
+            ' The port is freed however the loop ends, so a later connect can serve on it again.
+            If listener IsNot Nothing Then listener.Close()
         End Try
     End Sub
 
@@ -448,14 +453,18 @@ Partial Public Class Form1
     End Sub
 
     Public Function CommandString(Command As String, Optional Raw As Boolean = False) As String
+        ' Set while this call holds sem, so that a failure releases it only once.
+        Dim held As Boolean = False
         Try
             sem.Wait()
+            held = True
             ResetBuffers()
             SerialPort1.WriteLine(Command)
             tx_count += 1
             Dim line As String
             line = SerialPort1.ReadLine
 
+            held = False
             sem.Release()
             If (debug = True) Then
                 lbConnections.Items.Add(Command + "--> " & DateTime.UtcNow.ToLocalTime())
@@ -478,7 +487,7 @@ Partial Public Class Form1
         Catch
             tx_failed += 1
             txfail_label.Text = tx_failed
-            sem.Release()
+            If held Then sem.Release()
             notCon += 1
             If (notCon >= 10) Then
                 disconnect()

@@ -151,7 +151,8 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Opens the saved port. If that fails for any reason other than access denied, it looks up the
-    ''' hub's COM port through WMI and calls itself again with the port it found.
+    ''' hub's COM port through WMI and calls itself again with the port it found, unless that is the
+    ''' port that just failed.
     ''' </summary>
     Sub connect_to_powerbox()
         Try
@@ -188,7 +189,13 @@ Partial Public Class Form1
                 ' found.
                 Dim s As String = devicename
                 Dim i As Integer = s.IndexOf("(")
+                Dim failed_port As String = usbport
                 usbport = s.Substring(i + 1, s.IndexOf(")", i + 1) - i - 1)
+                ' The device is there but its port would not open: trying it again fails the same way.
+                If usbport = failed_port Then
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "UPBv2 - Cannot establish connection")
+                    Exit Sub
+                End If
                 connect_to_powerbox()
 
             Catch ex2 As Exception

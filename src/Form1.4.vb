@@ -131,7 +131,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Sends a relative move of j steps. It returns -1 whether the move was refused or sent, so
-    ''' callers cannot tell the two apart.
+    ''' callers cannot tell the two apart. With the limits on, a move that cannot be checked against
+    ''' them is refused.
     ''' </summary>
     Public Function move_stepper(ByVal j As Integer) As Integer
 
@@ -143,8 +144,8 @@ Partial Public Class Form1
 
         Try
             ' VB adds the position text and j numerically, e.g. position 1200 with j = -300 checks
-            ' 900 against the inner limit. If either conversion fails, the Catch drops through and
-            ' the move is sent without a limit check.
+            ' 900 against the inner limit. If either conversion fails, the Catch refuses the move
+            ' while the limits are on, and sends it unchecked while they are off.
             If (poslimitcheck.Checked And poslimitval_out.Value < focus_pos_label.Text + j) Then
                 MsgBox("Move " & step_goto.Value & " exceeds outer limit. Maximum position set: " & poslimitval_out.Value, MsgBoxStyle.Exclamation, "Focuser Limits")
                 Return -1
@@ -153,6 +154,7 @@ Partial Public Class Form1
                 Return -1
             End If
         Catch ex As Exception
+            If poslimitcheck.Checked Then Return -1
         End Try
 
         ' The UI shows the move at once; the board's own status report corrects it later.
@@ -432,8 +434,10 @@ Partial Public Class Form1
             OnOffSwitch4.Enabled = False
             DewNum1.Enabled = False
             DewNum2.Enabled = False
+            DewNum3.Enabled = False
             DewTrackBar1.Enabled = False
             DewTrackBar2.Enabled = False
+            DewTrackBar3.Enabled = False
             DewON.Enabled = False
             DewOFF.Enabled = False
             VregSwitch.Enabled = False
@@ -445,8 +449,10 @@ Partial Public Class Form1
             OnOffSwitch4.Enabled = True
             DewNum1.Enabled = True
             DewNum2.Enabled = True
+            DewNum3.Enabled = True
             DewTrackBar1.Enabled = True
             DewTrackBar2.Enabled = True
+            DewTrackBar3.Enabled = True
             DewON.Enabled = True
             DewOFF.Enabled = True
             VregSwitch.Enabled = True

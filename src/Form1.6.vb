@@ -457,11 +457,12 @@ Partial Public Class Form1
                 logString.AppendLine(item)
             Next
             ' The file name has minute resolution and append is False, so a second export within
-            ' the same minute overwrites the first. Any failure is swallowed without a message.
+            ' the same minute overwrites the first. A failure shows its message.
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro")
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro\" & instance & "debug-" & Date.Now.ToString("yyyy_MM_dd_HH_mm") & ".txt", logString.ToString(), False)
             MsgBox("Debug output exported to:" & My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Pegasus Astro\" & instance & "debug-" & Date.Now.ToString("yyyy_MM_dd_HH_mm") & ".txt", MsgBoxStyle.Information, "Exported to file")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -554,7 +555,7 @@ Partial Public Class Form1
         ' 99999.
         speedvalue = New String(speedvalue.Take(5).ToArray())
 
-        If Not IsNumeric(speedvalue) And speedvalue <> "" Then ' only show error if number was entered but not numeric and different than "empty"
+        If (Not IsNumeric(speedvalue) OrElse speedvalue < 0) And speedvalue <> "" Then ' only show error if what was entered is not numeric or is negative, and not "empty"
             MsgBox("Speed must be a positive numeric value", MsgBoxStyle.Critical, "Error")
             Exit Sub
         End If
@@ -574,7 +575,7 @@ Partial Public Class Form1
             backlash_steps_value = InputBox("Enter backlash steps", "Backlash Compensation ", "Type step count") 'prompt dialog
             backlash_steps_value = New String(backlash_steps_value.Take(5).ToArray())
 
-            If Not IsNumeric(backlash_steps_value) And backlash_steps_value <> "" Then ' only show error if number was entered but not numeric and different than "empty"
+            If (Not IsNumeric(backlash_steps_value) OrElse backlash_steps_value < 0) And backlash_steps_value <> "" Then ' only show error if what was entered is not numeric or is negative, and not "empty"
                 MsgBox("Backlash steps must be a positive numeric value", MsgBoxStyle.Critical, "Error")
                 xs_backlash_steps.CheckState = CheckState.Unchecked
                 Exit Sub

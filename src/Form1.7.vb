@@ -102,8 +102,7 @@ Partial Public Class Form1
             DevicesListView.Items.Clear()
 
             ' The loop asks for device index 0, 1, 2 and so on until SetupDiEnumDeviceInfo returns
-            ' False. The body still runs for the call that returned False, before the loop test
-            ' ends it.
+            ' False, and leaves at once on that call.
             Do
                 ReDim buffer_id(2048)
 
@@ -125,6 +124,7 @@ Partial Public Class Form1
 
                 'get device info
                 success = SetupDiEnumDeviceInfo(hDevInfo, devinfo, devInfoData)
+                If Not success Then Exit Do
 
                 ' Only the parent's instance ID is read. A device is listed only if its parent's
                 ' ID starts with "USB\", which keeps devices sitting below a USB node and drops
@@ -155,7 +155,7 @@ Partial Public Class Form1
                     Dim FriendlyName As String
 
                     'Get Port name
-                    SetupDiGetDeviceRegistryProperty(CInt(hDevInfo), devInfoData, _
+                    SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
                                                      SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_LOCATION_INFORMATION, _
                                                      IntPtr.Zero, buffer_location, 2048, size_pid_buffer)
                     ' The registry property call reports its size in bytes, so, unlike the parent
@@ -166,13 +166,13 @@ Partial Public Class Form1
                     'get device description
                     'can return 125 error 'The specified file could not be found'
                     size_pid_buffer = 0
-                    SetupDiGetDeviceRegistryProperty(CInt(hDevInfo), devInfoData, _
+                    SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
                                                      SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_FRIENDLYNAME, _
                                                      IntPtr.Zero, buffer_friendly_name, 2048, size_pid_buffer)
                     ' Many devices have no friendly name. A zero size means nothing was written,
                     ' so the device description is read into the same buffer instead.
                     If size_pid_buffer = 0 Then
-                        SetupDiGetDeviceRegistryProperty(CInt(hDevInfo), devInfoData, _
+                        SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
                                                      SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_DEVICEDESC, _
                                                      IntPtr.Zero, buffer_friendly_name, 2048, size_pid_buffer)
                     End If
@@ -180,7 +180,7 @@ Partial Public Class Form1
 
                     ' Get the manufacturer.
                     size_pid_buffer = 0
-                    SetupDiGetDeviceRegistryProperty(CInt(hDevInfo), devInfoData, _
+                    SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
                                                      SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_MFG, _
                                                      IntPtr.Zero, buffer_manufacturer, 2048, size_pid_buffer)
                     System.Text.Encoding.Unicode.GetString(buffer_manufacturer, 0, size_pid_buffer)
@@ -198,11 +198,13 @@ Partial Public Class Form1
                     ' so that marshalling back to a Unicode string at the end of this function will
                     ' work correctly.
                     Dim dim_bus_description_unicode As IntPtr = Marshal.AllocHGlobal(260 * Marshal.SystemDefaultCharSize)
+                    ' An empty string is left in place for a device that has no such description.
+                    Marshal.WriteInt16(dim_bus_description_unicode, 0)
 
                     SetupDiGetDeviceProperty(hDevInfo, devInfoData,
                          DEVPKEY_Device_BusReportedDeviceDesc,
                          bus_description_data_type,
-                         dim_bus_description_unicode, 2048, size_pid_buffer, 0)
+                         dim_bus_description_unicode, 260 * Marshal.SystemDefaultCharSize, size_pid_buffer, 0)
 
                     System.Text.Encoding.Unicode.GetString(buffer_pid, 0, size_pid_buffer)
 
@@ -224,14 +226,16 @@ Partial Public Class Form1
 
                 devinfo = devinfo + 1
             Loop While success
-            SetupDiDestroyDeviceInfoList(hDevInfo) ' Call this when you've finished using the device info list.
-            SetupDiDestroyDeviceInfoList(success)
-            DevicesListView.EndUpdate()
 
         Catch ex As Exception
             ' Any failure during enumeration resets the stored selection to the first item.
             usb_list_idx = 0
 
+        Finally
+            If hDevInfo <> IntPtr.Zero Then
+                SetupDiDestroyDeviceInfoList(hDevInfo) ' Call this when you've finished using the device info list.
+                DevicesListView.EndUpdate()
+            End If
         End Try
 
     End Sub

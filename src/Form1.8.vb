@@ -227,8 +227,9 @@ Partial Public Class Form1
             DevicesHandle = SetupDiGetClassDevs(ClassGuid, Nothing, IntPtr.Zero, Flags)
 
 
-            DevicesListView.BeginUpdate()
-            DevicesListView.Items.Clear()
+            ' The list view belongs to the UI thread, so this worker changes it through Invoke.
+            Invoke(New DelegateInvoke(Sub() DevicesListView.BeginUpdate()))
+            Invoke(New DelegateInvoke(Sub() DevicesListView.Items.Clear()))
             Do
                 ' VB array bounds are inclusive, so this holds 2049 bytes while 2048 is passed as
                 ' the size.
@@ -242,6 +243,7 @@ Partial Public Class Form1
 
                 'Fetches information for the next device.
                 Success = SetupDiEnumDeviceInfo(DevicesHandle, index, DeviceInfoData)
+                If Not Success Then Exit Do
 
 
                 If (CM_Get_Parent(pnpParent, DeviceInfoData.DevInst, 0) = 0) Then
@@ -310,19 +312,22 @@ Partial Public Class Form1
 
                     Dim propType As UInteger = 0
                     Dim psReported As IntPtr = Runtime.InteropServices.Marshal.AllocHGlobal(260 * Runtime.InteropServices.Marshal.SystemDefaultCharSize)
+                    ' A device with no bus-reported description reads as an empty string.
+                    Marshal.WriteInt16(psReported, 0)
 
-                    SetupDiGetDeviceProperty(DevicesHandle, DeviceInfoData, DEVPKEY_Device_BusReportedDeviceDesc, propType, psReported, 2048, requiredSize, 0)
+                    SetupDiGetDeviceProperty(DevicesHandle, DeviceInfoData, DEVPKEY_Device_BusReportedDeviceDesc, propType, psReported, 260 * Marshal.SystemDefaultCharSize, requiredSize, 0)
 
                     Encoding.Unicode.GetString(Buffer4, 0, requiredSize)
 
                     Dim sBusReportedDeviceDesc As String = Marshal.PtrToStringUni(psReported)
+                    Marshal.FreeHGlobal(psReported)
                     'if the location contains Port_#0001 then skip. Port_#+number is used to uniquely define multiple ftdi chips connected at the same time 
                     If (Unicodestr.Contains("Port_#") And Not Unicodestr.Contains("Port_#0001")) And (Not deviceDescriptionString.Contains("USB Hub")) Then
                         ' The bus-reported name is the item text and the location string becomes
                         ' the second column.
                         Dim lvtiHe As New System.Windows.Forms.ListViewItem(sBusReportedDeviceDesc)
-                        DevicesListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {lvtiHe})
-                        lvtiHe.SubItems.Add(Unicodestr)
+                        Invoke(New DelegateInvoke(Sub() DevicesListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {lvtiHe})))
+                        Invoke(New DelegateInvoke(Sub() lvtiHe.SubItems.Add(Unicodestr)))
 
                     End If
 
@@ -330,14 +335,15 @@ Partial Public Class Form1
 
                 index = index + 1
             Loop Until Success = False
-            SetupDiDestroyDeviceInfoList(DevicesHandle)
-            SetupDiDestroyDeviceInfoList(Success)
-
-            DevicesListView.EndUpdate()
 
         Catch ex As Exception
             ' Any failure during enumeration is swallowed; only usb_list_idx is reset.
             usb_list_idx = 0
+        Finally
+            If DevicesHandle <> IntPtr.Zero Then
+                SetupDiDestroyDeviceInfoList(DevicesHandle)
+                Invoke(New DelegateInvoke(Sub() DevicesListView.EndUpdate()))
+            End If
         End Try
         ' Holds the worker thread two seconds before DoWork returns, so each pass completes no
         ' sooner than that.
@@ -597,6 +603,7 @@ Partial Public Class Form1
                 ' Clearing form_close and stopping the timer undo the start of the close attempt.
                 form_close = False
                 Timer2.Stop()
+                seconds = 5
                 e.Cancel = True
             End If
         End If
@@ -605,8 +612,7 @@ Partial Public Class Form1
 
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        ' Counts down once per tick. seconds is not reset when a close is cancelled, so the next
-        ' attempt starts from whatever was left.
+        ' Counts down once per tick. A cancelled close sets seconds back to 5 for the next attempt.
         seconds = seconds - 1
         If seconds < 1 Then
             ' "~" is the SendKeys code for Enter. It goes to whichever window has focus, which is

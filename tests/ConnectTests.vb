@@ -41,6 +41,17 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Public Sub APortThatWillNotOpenIsReportedOnce()
+        app.StartDevice()
+        File.Delete(Path.Combine(Environment.CurrentDirectory, "COM7"))
+        app.Click(app.Form.BTComboBox)
+        app.Ui(Sub() app.Form.BTComboBox.SelectedIndex = 0)
+        app.Click(app.Form.ConnectButton)
+        app.WaitForMessage("UPBv2 - Cannot establish connection")
+        Assert.False(app.Ui(Function() app.Form.SerialPort1.IsOpen))
+    End Sub
+
+    <Fact>
     Public Sub StoppingTheDeviceEndsInLostCommunication()
         app.Connect()
         app.StopDevice()
