@@ -1,13 +1,6 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents WorkerUSBList As System.ComponentModel.BackgroundWorker
-    Friend WithEvents LogInSeperator16 As UPB.LogInSeperator
-    Friend WithEvents LogInSeperator15 As UPB.LogInSeperator
-    Friend WithEvents LogInSeperator17 As UPB.LogInSeperator
-    Friend WithEvents LogInLabel32 As UPB.LogInLabel
-
     Public Structure DEVPROPKEY
         Public fmtid As Guid
         Public pid As UInteger
