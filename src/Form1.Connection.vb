@@ -514,7 +514,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub OnOffSwitch4_Click1(sender2 As Object, e As EventArgs) Handles OnOffSwitch4.Click
+    Private Sub OnOffSwitch4_Click(sender2 As Object, e As EventArgs) Handles OnOffSwitch4.Click
         Try
             If OnOffSwitch4.Toggled = LogInOnOffSwitch.Toggles.NotToggled Then
                 CommandString("P4:0", False)

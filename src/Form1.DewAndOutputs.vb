@@ -165,7 +165,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub ToolStripButton1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Form5.Show()
 
 
@@ -377,7 +377,7 @@ Partial Public Class Form1
     ''' index of the last voltage actually applied, or a refusal shows a voltage the device is not
     ''' set to.
     ''' </summary>
-    Private Sub LogInComboBox1_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegVoltCombo.SelectionChangeCommitted
+    Private Sub RegVoltCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegVoltCombo.SelectionChangeCommitted
 
         If (MessageBox.Show("You are about to modify the voltage of the variable output ->" & RegVoltCombo.Text & "V. Please make sure about this action and ensure that your device can accept the new selected voltage.", "Are you sure?", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes) Then
 
@@ -473,7 +473,7 @@ Partial Public Class Form1
     ''' "Output1". The name is saved under out1name. The grey 54,54,54 marks display mode and
     ''' 30,30,30 marks edit mode.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out1Label.KeyPress
+    Private Sub Out1Label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out1Label.KeyPress
         Try
             If e.KeyChar = Chr(13) Then
                 Out1Label.ReadOnly = True

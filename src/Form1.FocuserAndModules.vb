@@ -7,7 +7,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub LogInButton1_Click(sender As Object, e As EventArgs) Handles DewON.Click
+    Private Sub DewON_Click(sender As Object, e As EventArgs) Handles DewON.Click
         ' While the auto-dew box is shown, manual full power is refused, so auto-dew keeps control
         ' of the channels.
         If AutoDewBox.Visible = False Then
@@ -30,7 +30,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub LogInButton2_Click(sender As Object, e As EventArgs) Handles DewOFF.Click
+    Private Sub DewOFF_Click(sender As Object, e As EventArgs) Handles DewOFF.Click
         ' Same rule as DewON: manual changes are refused while auto-dew is shown.
         If AutoDewBox.Visible = False Then
             Try
@@ -335,7 +335,7 @@ Partial Public Class Form1
         Return -1
     End Function
 
-    Private Sub LogInButtonWithProgress1_Click(sender As Object, e As EventArgs) Handles motor_slew_btn.Click
+    Private Sub motor_slew_btn_Click(sender As Object, e As EventArgs) Handles motor_slew_btn.Click
         motor_slew()
     End Sub
     Public Sub motor_slew()
@@ -377,7 +377,7 @@ Partial Public Class Form1
         move_stepper(motor_step_plus_2.Text)
     End Sub
 
-    Private Sub motor_step_plus1_Click(sender As Object, e As EventArgs) Handles motor_step_plus_1.Click
+    Private Sub motor_step_plus_1_Click(sender As Object, e As EventArgs) Handles motor_step_plus_1.Click
         move_stepper(motor_step_plus_1.Text)
     End Sub
 
@@ -426,7 +426,7 @@ Partial Public Class Form1
         SerialPort1.DiscardOutBuffer()
     End Sub
 
-    Private Sub LogInCheckBox1_CheckedChanged(sender As Object) Handles LockControlsChk.CheckedChanged
+    Private Sub LockControlsChk_CheckedChanged(sender As Object) Handles LockControlsChk.CheckedChanged
         If LockControlsChk.Checked Then
             OnOffSwitch1.Enabled = False
             OnOffSwitch2.Enabled = False
@@ -468,7 +468,7 @@ Partial Public Class Form1
         DewTrackBar2.Value = DewNum2.Value
     End Sub
 
-    Private Sub LogInButton6_Click(sender As Object, e As EventArgs) Handles SetPowerON.Click
+    Private Sub SetPowerON_Click(sender As Object, e As EventArgs) Handles SetPowerON.Click
         Try
             ' One 0/1 digit per output, e.g. outputs 1 and 3 checked give "PE:1010". Any
             ' exception, not only a closed port, shows the connect message.
@@ -565,7 +565,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ConnectButtonTool.Click
+    Private Sub ConnectButtonTool_Click(sender As Object, e As EventArgs) Handles ConnectButtonTool.Click
         ConnectButton_Click(sender, e)
     End Sub
 
@@ -619,7 +619,7 @@ Partial Public Class Form1
     Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
     End Sub
 
-    Private Sub LogInButton8_Click(sender As Object, e As EventArgs) Handles ResetBtn.Click
+    Private Sub ResetBtn_Click(sender As Object, e As EventArgs) Handles ResetBtn.Click
         ' Reboots the controller only after a Yes; send errors are ignored.
         If (MsgBoxResult.Yes = MsgBox("Are you sure you want to reboot the controller?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "WARNING")) Then
             Try
@@ -629,7 +629,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles ShutTimerButton.Click
+    Private Sub ShutTimerButton_Click(sender As Object, e As EventArgs) Handles ShutTimerButton.Click
         Form_Timer.Show()
     End Sub
 

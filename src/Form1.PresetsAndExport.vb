@@ -247,7 +247,7 @@ Partial Public Class Form1
 #Region "Save Json Settings"
     ' Add Smart Hub settings to Json Settings
 
-    Private Sub LogInButton6_Click_3(sender As Object, e As EventArgs) Handles LogInButton6.Click
+    Private Sub LogInButton6_Click(sender As Object, e As EventArgs) Handles LogInButton6.Click
         'send hub enable command
         Try
             ' Each port becomes one digit because Convert.ToInt16 turns True into 1 and False into
@@ -640,7 +640,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "SET_STEPUP_VOLTAGE"
-    Private Sub LogInButton8_Click_3(sender As Object, e As EventArgs) Handles xp_stepup_set.Click
+    Private Sub xp_stepup_set_Click(sender As Object, e As EventArgs) Handles xp_stepup_set.Click
         If MessageBox.Show("You are about to modify the voltage of the variable step up output ->" & xp_stepup_val.Value & "V. Please make sure about this action and ensure that your device can accept the new selected voltage.", "Are you sure?", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             If MessageBox.Show("Set voltage ->" & xp_stepup_val.Value & "V. New setting will be stored in memory", "Double Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' Both commands carry the same value, for example 12 gives "PX:12" and then

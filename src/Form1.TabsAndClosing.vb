@@ -203,11 +203,11 @@ Partial Public Class Form1
 
     End Sub
     Private Sub GlobalUSBONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlobalUSBONToolStripMenuItem.Click
-        LogInButton6_Click_1(sender, e)
+        USBHubOn_Click(sender, e)
     End Sub
 
     Private Sub GlobalUSBOFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlobalUSBOFFToolStripMenuItem.Click
-        LogInButton2_Click_1(sender, e)
+        USBHubOff_Click(sender, e)
     End Sub
     Private Sub WorkerUSBList_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles WorkerUSBList.DoWork
         Dim ClassGuid As New Guid
@@ -426,7 +426,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub LogInTrackBar2_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DewAggrBar.MouseUp
+    Private Sub DewAggrBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DewAggrBar.MouseUp
         Dim resultaggr As MsgBoxResult
         resultaggr = MsgBox("This is a one-off setting stored in memory and retrieved during controller startup. Do you want to set auto-dew to power level ->" & DewAggrBar.Value & "?" & "    We recommend to set the value to " & "8", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Auto-Dew Heater Aggresiveness")
         If resultaggr = MsgBoxResult.Yes Then
@@ -453,7 +453,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub LogInButton6_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i2cResetBtn.Click
+    Private Sub i2cResetBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i2cResetBtn.Click
 
 
         Dim result As MsgBoxResult

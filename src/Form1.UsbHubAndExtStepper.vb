@@ -109,7 +109,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub LogInButton6_Click_1(sender As System.Object, e As System.EventArgs) Handles USBHubOn.Click ' COMANDA USB ON
+    Private Sub USBHubOn_Click(sender As System.Object, e As System.EventArgs) Handles USBHubOn.Click ' COMANDA USB ON
         ' Each port command is followed by its switch update, in port order 1 to 6.
         CommandString("U1:1", False) ' Arduino Command
         USB1Switch.Toggled = LogInOnOffSwitch.Toggles.Toggled
@@ -128,7 +128,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Unlike switching the ports on, turning them off asks for confirmation first.
     ''' </summary>
-    Private Sub LogInButton2_Click_1(sender As System.Object, e As System.EventArgs) Handles USBHubOff.Click ' COMANDA USB OFF
+    Private Sub USBHubOff_Click(sender As System.Object, e As System.EventArgs) Handles USBHubOff.Click ' COMANDA USB OFF
         If MessageBox.Show("Turn off all USB Ports?", "Are you sure?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = _
         DialogResult.Yes Then
             CommandString("U1:0", False) ' Arduino Command
@@ -146,7 +146,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub LogInButton8_Click_1(sender As System.Object, e As System.EventArgs) Handles USBHubCycle.Click ' COMANDA USB CYCLE
+    Private Sub USBHubCycle_Click(sender As System.Object, e As System.EventArgs) Handles USBHubCycle.Click ' COMANDA USB CYCLE
         If MessageBox.Show("Recycle all USB Ports?", "Are you sure?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = _
         DialogResult.Yes Then
             CommandString("U1:0", False) ' Arduino Command
@@ -364,7 +364,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub LogInButton1_Click_2(sender As Object, e As EventArgs) Handles LogInButton1.Click
+    Private Sub LogInButton1_Click(sender As Object, e As EventArgs) Handles LogInButton1.Click
         Dim FILE_NAME As String = "changelog.txt"
         ' The relative name resolves against the current working directory, which need not be the
         ' program folder. Process.Start opens the file with the application associated with .txt
@@ -376,7 +376,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub LogInButton2_Click_2(sender As Object, e As EventArgs) Handles LogInButton2.Click
+    Private Sub LogInButton2_Click(sender As Object, e As EventArgs) Handles LogInButton2.Click
         ' Clearing the list also empties what the debug export writes.
         lbConnections.Items.Clear()
     End Sub
@@ -399,12 +399,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub LogInButton8_Click_2(sender As System.Object, e As System.EventArgs) Handles xs_motor_step_plus_2.Click
+    Private Sub xs_motor_step_plus_2_Click(sender As System.Object, e As System.EventArgs) Handles xs_motor_step_plus_2.Click
         ' The button caption is the step count passed, so changing the caption changes the move.
         move_ext_stepper(xs_motor_step_plus_2.Text)
     End Sub
 
-    Private Sub LogInButton12_Click(sender As System.Object, e As System.EventArgs) Handles xs_motor_step_min_2.Click
+    Private Sub xs_motor_step_min_2_Click(sender As System.Object, e As System.EventArgs) Handles xs_motor_step_min_2.Click
         move_ext_stepper(xs_motor_step_min_2.Text)
     End Sub
 
@@ -412,7 +412,7 @@ Partial Public Class Form1
         CommandString("XS:6", False)
     End Sub
 
-    Private Sub LogInButtonWithProgress1_Click_1(sender As System.Object, e As System.EventArgs) Handles LogInButtonWithProgress1.Click
+    Private Sub LogInButtonWithProgress1_Click(sender As System.Object, e As System.EventArgs) Handles LogInButtonWithProgress1.Click
         ' The command is "XS:3#" followed by the control's current value.
         CommandString("XS:3#" & xs_step_goto.Value, False)
     End Sub
@@ -466,7 +466,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles xs_reverse.Click
+    Private Sub xs_reverse_Click(sender As System.Object, e As System.EventArgs) Handles xs_reverse.Click
         If MessageBox.Show("Reverse motor direction if you find out that motor requires negative steps to move your focuser outwards. This is a one off setting.", "Reverse Motor Direction?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = _
         DialogResult.Yes Then
             ' The direction codes here are 2 for reversed and 1 for normal; the SR command below
@@ -516,7 +516,7 @@ Partial Public Class Form1
         CommandString("XS:9#4", False)
     End Sub
 
-    Private Sub xs_step_pega_Click(sender As System.Object, e As System.EventArgs) Handles xs_speed_pega.Click
+    Private Sub xs_speed_pega_Click(sender As System.Object, e As System.EventArgs) Handles xs_speed_pega.Click
         ' The speed items act as a radio group too. The fixed values sent are 400 here, 1000 for
         ' hsm and 200 for low.
         xs_speed_pega.Checked = True
@@ -565,7 +565,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton2_Click_1(sender As System.Object, e As System.EventArgs) Handles xs_backlash_steps.Click
+    Private Sub xs_backlash_steps_Click(sender As System.Object, e As System.EventArgs) Handles xs_backlash_steps.Click
         ' Checked means compensation is being turned on and needs a step count. Unchecked sends a
         ' count of 0.
         If xs_backlash_steps.CheckState = CheckState.Checked Then

@@ -1,6 +1,6 @@
 Public Class Form4
 
-    Private Sub LogInButton1_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
         ' Keyed by filter name, so saving again for the same filter overwrites it. The label text
         ' is stored unchecked and only converted on restore.
         SaveSetting("Pegasus", "UPB2", "focus_" & Form1.filtername, (Form1.focus_pos_label.Text)) 'motor focuser

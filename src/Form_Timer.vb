@@ -12,7 +12,7 @@ Public Class Form_Timer
         Return TimeSpan.FromSeconds(((CDate(SetTime.Value.ToString("HH:mm:ss")) - TimeOfDay).TotalSeconds + 86400) Mod 86400)
     End Function
 
-    Private Sub LogInButton1_Click(sender As System.Object, e As System.EventArgs) Handles TimerButton.Click
+    Private Sub TimerButton_Click(sender As System.Object, e As System.EventArgs) Handles TimerButton.Click
         If TimerShutdown.Enabled = True Then
             TimerShutdown.Enabled = False
             SetTime.Enabled = True

@@ -60,7 +60,7 @@ Public Class DewTests
         app.Status("PD:2")
         Dim before As Integer = CInt(app.PA(9))
         app.Ui(Sub() app.Form.DewAggrBar.Value = 2)
-        app.Invoke("LogInTrackBar2_MouseUp", app.Form.DewAggrBar, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        app.Invoke("DewAggrBar_MouseUp", app.Form.DewAggrBar, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Dim after As Integer = CInt(app.PA(9))
         Assert.True(after > 0 AndAlso after < before, "dew A " & before & " -> " & after)
     End Sub

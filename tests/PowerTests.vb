@@ -63,14 +63,14 @@ Public Class PowerTests
 
         app.Click(app.Form.RegVoltCombo)
         app.Ui(Sub() app.Form.RegVoltCombo.SelectedIndex = 2)
-        app.Invoke("LogInComboBox1_SelectionChangeCommitted", app.Form.RegVoltCombo, EventArgs.Empty)
+        app.Invoke("RegVoltCombo_SelectionChangeCommitted", app.Form.RegVoltCombo, EventArgs.Empty)
         Assert.Equal("P8:1:5", app.Status("P8"))
         Assert.Equal(2, app.Messages.Count)
 
         app.Answer = DialogResult.No
         app.Click(app.Form.RegVoltCombo)
         app.Ui(Sub() app.Form.RegVoltCombo.SelectedIndex = 5)
-        app.Invoke("LogInComboBox1_SelectionChangeCommitted", app.Form.RegVoltCombo, EventArgs.Empty)
+        app.Invoke("RegVoltCombo_SelectionChangeCommitted", app.Form.RegVoltCombo, EventArgs.Empty)
         Assert.Equal("P8:1:5", app.Status("P8"))
         Assert.Equal("5", app.Ui(Function() app.Form.RegVoltCombo.Text))
     End Sub
@@ -80,7 +80,7 @@ Public Class PowerTests
         app.Click(app.Form.Out1Label)
         Assert.False(app.Ui(Function() app.Form.Out1Label.ReadOnly))
         app.Ui(Sub() app.Form.Out1Label.Text = "Camera")
-        app.Invoke("TextBox1_KeyPress", app.Form.Out1Label, New KeyPressEventArgs(Chr(13)))
+        app.Invoke("Out1Label_KeyPress", app.Form.Out1Label, New KeyPressEventArgs(Chr(13)))
         Assert.True(app.Ui(Function() app.Form.Out1Label.ReadOnly))
         Assert.Equal("Camera", GetSetting("Pegasus", "UPBv2", "out1name", ""))
     End Sub
