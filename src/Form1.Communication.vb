@@ -66,7 +66,7 @@ Partial Public Class Form1
                     Dim buffer3(2048) As Byte
                     Dim propertyRegDataType As UInt32 = Nothing
                     iLen = 0
-                    SetupDiGetDeviceRegistryProperty(lpInfoSet, tDevInfoData, SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_HARDWAREID, IntPtr.Zero, buffer, 2048, iLen)
+                    SetupDiGetDeviceRegistryProperty(lpInfoSet, tDevInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_HARDWAREID, IntPtr.Zero, buffer, 2048, iLen)
                     dName = Encoding.Unicode.GetString(buffer, 0, iLen)
                     iLen = 0
 

@@ -156,7 +156,7 @@ Partial Public Class Form1
 
                     'Get Port name
                     SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
-                                                     SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_LOCATION_INFORMATION, _
+                                                     SetupDiGetDeviceRegistryPropertyEnum.SPDRP_LOCATION_INFORMATION, _
                                                      IntPtr.Zero, buffer_location, 2048, size_pid_buffer)
                     ' The registry property call reports its size in bytes, so, unlike the parent
                     ' ID above, this length is used without doubling.
@@ -167,13 +167,13 @@ Partial Public Class Form1
                     'can return 125 error 'The specified file could not be found'
                     size_pid_buffer = 0
                     SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
-                                                     SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_FRIENDLYNAME, _
+                                                     SetupDiGetDeviceRegistryPropertyEnum.SPDRP_FRIENDLYNAME, _
                                                      IntPtr.Zero, buffer_friendly_name, 2048, size_pid_buffer)
                     ' Many devices have no friendly name. A zero size means nothing was written,
                     ' so the device description is read into the same buffer instead.
                     If size_pid_buffer = 0 Then
                         SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
-                                                     SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_DEVICEDESC, _
+                                                     SetupDiGetDeviceRegistryPropertyEnum.SPDRP_DEVICEDESC, _
                                                      IntPtr.Zero, buffer_friendly_name, 2048, size_pid_buffer)
                     End If
                     FriendlyName = System.Text.Encoding.Unicode.GetString(buffer_friendly_name, 0, size_pid_buffer)
@@ -181,7 +181,7 @@ Partial Public Class Form1
                     ' Get the manufacturer.
                     size_pid_buffer = 0
                     SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
-                                                     SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_MFG, _
+                                                     SetupDiGetDeviceRegistryPropertyEnum.SPDRP_MFG, _
                                                      IntPtr.Zero, buffer_manufacturer, 2048, size_pid_buffer)
                     System.Text.Encoding.Unicode.GetString(buffer_manufacturer, 0, size_pid_buffer)
 

@@ -35,7 +35,7 @@ Partial Class Form1
         Public Reserved As IntPtr
     End Structure
 
-    Public Enum SetupDiGetDeviceRegisTryPropertyEnum As UInteger
+    Public Enum SetupDiGetDeviceRegistryPropertyEnum As UInteger
         SPDRP_DEVICEDESC = 0UI
         SPDRP_HARDWAREID = 1UI
         SPDRP_COMPATIBLEIDS = 2UI

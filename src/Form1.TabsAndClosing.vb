@@ -275,7 +275,7 @@ Partial Public Class Form1
                     Dim Buffer4(2 * 1024) As Byte
 
 
-                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_LOCATION_INFORMATION, IntPtr.Zero, Buffer3, (2 * 1024), requiredSize)
+                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_LOCATION_INFORMATION, IntPtr.Zero, Buffer3, (2 * 1024), requiredSize)
 
 
 
@@ -285,12 +285,12 @@ Partial Public Class Form1
 
                     requiredSize = 0
 
-                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_FRIENDLYNAME, IntPtr.Zero, Buffer1, (2 * 1024), requiredSize)
+                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_FRIENDLYNAME, IntPtr.Zero, Buffer1, (2 * 1024), requiredSize)
 
                     ' A requiredSize that is still zero means no friendly name is stored, so the
                     ' device description is read into the same buffer instead.
                     If requiredSize = 0 Then
-                        SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_DEVICEDESC, IntPtr.Zero, Buffer1, (2 * 1024), requiredSize)
+                        SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_DEVICEDESC, IntPtr.Zero, Buffer1, (2 * 1024), requiredSize)
                     End If
 
                     deviceDescriptionString = Encoding.Unicode.GetString(Buffer1, 0, requiredSize)
@@ -298,7 +298,7 @@ Partial Public Class Form1
 
                     requiredSize = 0
 
-                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegisTryPropertyEnum.SPDRP_MFG, IntPtr.Zero, Buffer2, (2 * 1024), requiredSize)
+                    SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_MFG, IntPtr.Zero, Buffer2, (2 * 1024), requiredSize)
                     Encoding.Unicode.GetString(Buffer2, 0, requiredSize)
 
                     ' Try to use MSDN RFE

@@ -87,7 +87,7 @@ Partial Public Class Form1
     ''' into it. PropertyRegDataType may be IntPtr.Zero when the registry type is not needed. String
     ''' properties come back as UTF-16 bytes with a trailing null.
     ''' </summary>
-    Private Declare Unicode Function SetupDiGetDeviceRegistryProperty Lib "setupapi.dll" Alias "SetupDiGetDeviceRegistryPropertyW" (ByVal DeviceInfoSet As IntPtr, ByRef DeviceInfoData As SP_DEVINFO_DATA, ByVal [Property] As SetupDiGetDeviceRegisTryPropertyEnum, ByVal PropertyRegDataType As IntPtr, ByVal PropertyBuffer As Byte(), ByVal PropertyBufferSize As Integer, ByRef RequiredSize As Integer) As Boolean
+    Private Declare Unicode Function SetupDiGetDeviceRegistryProperty Lib "setupapi.dll" Alias "SetupDiGetDeviceRegistryPropertyW" (ByVal DeviceInfoSet As IntPtr, ByRef DeviceInfoData As SP_DEVINFO_DATA, ByVal [Property] As SetupDiGetDeviceRegistryPropertyEnum, ByVal PropertyRegDataType As IntPtr, ByVal PropertyBuffer As Byte(), ByVal PropertyBufferSize As Integer, ByRef RequiredSize As Integer) As Boolean
 
     ''' <summary>
     ''' A return of 0 (CR_SUCCESS) means dnParentDevInst was filled in. Any other value leaves it
