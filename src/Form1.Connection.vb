@@ -1,8 +1,6 @@
 Imports System.Threading
 Imports System.Net.Sockets
 Imports Microsoft.Win32
-Imports UPB.Power_Control
-Imports UPB.Temp_Sensor
 Imports System.Threading.Thread
 Imports System.Globalization
 Imports System.Math
