@@ -62,8 +62,6 @@ Partial Public Class Form1
                 If (sDevID.StartsWith("USB\")) And last Then
                     Dim dName As String
                     Dim buffer(2048) As Byte
-                    Dim buffer2(2048) As Byte
-                    Dim buffer3(2048) As Byte
                     Dim propertyRegDataType As UInt32 = Nothing
                     iLen = 0
                     SetupDiGetDeviceRegistryProperty(lpInfoSet, tDevInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_HARDWAREID, IntPtr.Zero, buffer, 2048, iLen)
@@ -87,7 +85,6 @@ Partial Public Class Form1
                                                            iLen, _
                                                            0)
 
-                    Dim dName3 As String = Encoding.Unicode.GetString(buffer3, 0, iLen)
                     Dim dName2 As String = If(isValid, Marshal.PtrToStringUni(propertyBuffer), "")
                     Marshal.FreeHGlobal(propertyBuffer)
 

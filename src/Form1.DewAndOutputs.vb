@@ -412,9 +412,9 @@ Partial Public Class Form1
     End Sub
     Private Sub DewNum3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewNum3.KeyPress
         Try
-            ' Enter (character 13) copies the typed value into the slider. The slider's
+            ' Enter copies the typed value into the slider. The slider's
             ' ValueChanged handler is what sends the P7 command.
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 DewTrackBar3.Value = DewNum3.Value
 
             End If
@@ -475,7 +475,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Out1Label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out1Label.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 Out1Label.ReadOnly = True
                 Out1Label.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -496,7 +496,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Out2Label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out2Label.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 Out2Label.ReadOnly = True
                 Out2Label.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -516,7 +516,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Out3Label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out3Label.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 Out3Label.ReadOnly = True
                 Out3Label.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -536,7 +536,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Out4Label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Out4Label.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 Out4Label.ReadOnly = True
                 Out4Label.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -621,7 +621,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DewALabel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewALabel.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 DewALabel.ReadOnly = True
                 DewALabel.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -642,7 +642,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DewBLabel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewBLabel.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 DewBLabel.ReadOnly = True
                 DewBLabel.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")
@@ -663,7 +663,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DewCLabel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewCLabel.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 DewCLabel.ReadOnly = True
                 DewCLabel.BorderStyle = BorderStyle.None
                 SendKeys.Send("{TAB}")

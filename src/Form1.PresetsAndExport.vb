@@ -34,8 +34,8 @@ Partial Public Class Form1
         motor_speed_custom.Checked = False
         motor_speed_custom.Text = "Custom"
         ' Sets the maximum speed to a fixed 1000. The low item sends 200 instead.
-        CommandString("SS:" & "1000", False)
-        MsgBox("Motor Max Speed set to: " & "1000", MsgBoxStyle.Information, "Motor Max Speed")
+        CommandString("SS:1000", False)
+        MsgBox("Motor Max Speed set to: 1000", MsgBoxStyle.Information, "Motor Max Speed")
     End Sub
 
     'Changes Maximum Speed
@@ -45,8 +45,8 @@ Partial Public Class Form1
         motor_speed_low.Checked = True
         motor_speed_custom.Checked = False
         motor_speed_custom.Text = "Custom"
-        CommandString("SS:" & "200", False)
-        MsgBox("Motor Max Speed set to: " & "200", MsgBoxStyle.Information, "Motor Max Speed")
+        CommandString("SS:200", False)
+        MsgBox("Motor Max Speed set to: 200", MsgBoxStyle.Information, "Motor Max Speed")
     End Sub
 
 #End Region
@@ -150,7 +150,6 @@ Partial Public Class Form1
                     Dim buffer_friendly_name(2048) As Byte
                     Dim buffer_manufacturer(2048) As Byte
                     Dim buffer_location(2048) As Byte
-                    Dim buffer_pid(2048) As Byte
                     Dim DimLocationInfo As String
                     Dim FriendlyName As String
 
@@ -183,7 +182,6 @@ Partial Public Class Form1
                     SetupDiGetDeviceRegistryProperty(hDevInfo, devInfoData, _
                                                      SetupDiGetDeviceRegistryPropertyEnum.SPDRP_MFG, _
                                                      IntPtr.Zero, buffer_manufacturer, 2048, size_pid_buffer)
-                    System.Text.Encoding.Unicode.GetString(buffer_manufacturer, 0, size_pid_buffer)
 
                     'get bus reported description friendly name works only on windows 8
                     DEVPKEY_Device_BusReportedDeviceDesc = New DEVPROPKEY
@@ -206,7 +204,6 @@ Partial Public Class Form1
                          bus_description_data_type,
                          dim_bus_description_unicode, 260 * Marshal.SystemDefaultCharSize, size_pid_buffer, 0)
 
-                    System.Text.Encoding.Unicode.GetString(buffer_pid, 0, size_pid_buffer)
 
                     'marshals dim_bus_description unmanaged obj into managed one
                     Dim DimBusDescription = Marshal.PtrToStringUni(dim_bus_description_unicode)
@@ -547,10 +544,10 @@ Partial Public Class Form1
 
             ' Each chart's series values are exported as a DataSet. Table 0 holds the recorded
             ' points.
-            ds_volt = CType(ChartVolt.DataManipulator.ExportSeriesValues, DataSet)
-            ds_curr = CType(ChartCurr.DataManipulator.ExportSeriesValues, DataSet)
-            ds_temp = CType(ChartTemp.DataManipulator.ExportSeriesValues, DataSet)
-            ds_hum = CType(ChartRH.DataManipulator.ExportSeriesValues, DataSet)
+            ds_volt = ChartVolt.DataManipulator.ExportSeriesValues
+            ds_curr = ChartCurr.DataManipulator.ExportSeriesValues
+            ds_temp = ChartTemp.DataManipulator.ExportSeriesValues
+            ds_hum = ChartRH.DataManipulator.ExportSeriesValues
             'check if any records recorded
             If ds_volt.Tables(0).Rows.Count > 0 Then
                 'create dir
@@ -604,9 +601,9 @@ Partial Public Class Form1
     End Sub
     Private Sub DisableAccelerationMenuItem_Click(sender As Object, e As EventArgs)
         If DisableAccelerationMenuItem.Checked Then
-            CommandString("SJ:" & 1, False)
+            CommandString("SJ:1", False)
         Else
-            CommandString("SJ:" & 0, False)
+            CommandString("SJ:0", False)
         End If
     End Sub
     Private Sub ExportLogButton_ButtonClick(sender As Object, e As EventArgs) Handles ExportLogButton.ButtonClick
@@ -625,13 +622,13 @@ Partial Public Class Form1
             ' item back without sending anything to the device.
             If MessageBox.Show("This action will force motor to run at full speed on every move command.", "Disable Motor Acceleration / Deceleration?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' SJ:1 turns acceleration off, meaning full-speed moves. SJ:0 turns it back on.
-                CommandString("SJ:" & 1, False)
+                CommandString("SJ:1", False)
             Else
                 DisableAccelerationMenuItem.Checked = False
             End If
         Else
             If MessageBox.Show("This action will enable acceleration / deceleration to motor, forcing it to gradually increase or decrease speed.", "Enable Motor Acceleration / Deceleration?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                CommandString("SJ:" & 0, False)
+                CommandString("SJ:0", False)
             Else
                 DisableAccelerationMenuItem.Checked = True
             End If
@@ -646,7 +643,7 @@ Partial Public Class Form1
                 ' Both commands carry the same value, for example 12 gives "PX:12" and then
                 ' "XP:2#12". They are sent only after two separate Yes answers.
                 CommandString("PX:" & xp_stepup_val.Value, False)
-                CommandString("XP:" & "2" & "#" & xp_stepup_val.Value, False)
+                CommandString("XP:2#" & xp_stepup_val.Value, False)
             End If
         End If
     End Sub

@@ -272,7 +272,6 @@ Partial Public Class Form1
                     Dim Buffer1(2 * 1024) As Byte
                     Dim Buffer2(2 * 1024) As Byte
                     Dim Buffer3(2 * 1024) As Byte
-                    Dim Buffer4(2 * 1024) As Byte
 
 
                     SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_LOCATION_INFORMATION, IntPtr.Zero, Buffer3, (2 * 1024), requiredSize)
@@ -299,7 +298,6 @@ Partial Public Class Form1
                     requiredSize = 0
 
                     SetupDiGetDeviceRegistryProperty(DevicesHandle, DeviceInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_MFG, IntPtr.Zero, Buffer2, (2 * 1024), requiredSize)
-                    Encoding.Unicode.GetString(Buffer2, 0, requiredSize)
 
                     ' Try to use MSDN RFE
 
@@ -317,7 +315,6 @@ Partial Public Class Form1
 
                     SetupDiGetDeviceProperty(DevicesHandle, DeviceInfoData, DEVPKEY_Device_BusReportedDeviceDesc, propType, psReported, 260 * Marshal.SystemDefaultCharSize, requiredSize, 0)
 
-                    Encoding.Unicode.GetString(Buffer4, 0, requiredSize)
 
                     Dim sBusReportedDeviceDesc As String = Marshal.PtrToStringUni(psReported)
                     Marshal.FreeHGlobal(psReported)
@@ -368,13 +365,13 @@ Partial Public Class Form1
             If tempString(0) = "P5" Then Devicestring = "Dew A"
             If tempString(0) = "P6" Then Devicestring = "Dew B"
             If tempString(0) = "P7" Then Devicestring = "Dew C"
-            LogBox.AppendText(Date.Now & " " & "Port change: " & Devicestring & "->" & tempString(1))
+            LogBox.AppendText(Date.Now & " Port change: " & Devicestring & "->" & tempString(1))
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("P8:") Then
 
             LogBox.SelectionColor = Color.Yellow
-            LogBox.AppendText(Date.Now & " " & "Adjustable Port Voltage Select: ->" & tempString(1) & "V")
+            LogBox.AppendText(Date.Now & " Adjustable Port Voltage Select: ->" & tempString(1) & "V")
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("P1") Or Command.StartsWith("P2") Or Command.StartsWith("P3") Or Command.StartsWith("P4") Then
@@ -383,28 +380,28 @@ Partial Public Class Form1
             ' Values above 1 are shown as the number itself, so "P3:150" logs "150" rather than
             ' OFF. A non-numeric value makes CDbl throw.
             If CDbl(tempString(1)) > 1 Then Devicestring = tempString(1)
-            LogBox.AppendText(Date.Now & " " & "Port change: " & " " & tempString(0) & "->" & Devicestring)
+            LogBox.AppendText(Date.Now & " Port change:  " & tempString(0) & "->" & Devicestring)
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("U1") Or Command.StartsWith("U2") Or Command.StartsWith("U3") Or Command.StartsWith("U4") Or Command.StartsWith("U5") Or Command.StartsWith("U6") Then
             If tempString(1) = "1" Then Devicestring = "ON" Else Devicestring = "OFF"
             LogBox.SelectionColor = Color.Yellow
-            LogBox.AppendText(Date.Now & " " & "USB change: " & tempString(0) & "->" & Devicestring)
+            LogBox.AppendText(Date.Now & " USB change: " & tempString(0) & "->" & Devicestring)
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("SG") Then
-            LogBox.AppendText(Date.Now & " " & "Motor Move (steps) ->" & tempString(1))
+            LogBox.AppendText(Date.Now & " Motor Move (steps) ->" & tempString(1))
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("SM") Then
-            LogBox.AppendText(Date.Now & " " & "Motor Move Absolute Position ->" & tempString(1))
+            LogBox.AppendText(Date.Now & " Motor Move Absolute Position ->" & tempString(1))
             LogBox.AppendText(Environment.NewLine)
 
         ElseIf Command.StartsWith("PZ") Then
             If tempString(1) = "1" Then Devicestring = "ON" Else Devicestring = "OFF"
             LogBox.SelectionColor = Color.Yellow
 
-            LogBox.AppendText(Date.Now & " " & "Global Enable/Disable 4x12V & Dew Heater Ports ->" & Devicestring)
+            LogBox.AppendText(Date.Now & " Global Enable/Disable 4x12V & Dew Heater Ports ->" & Devicestring)
             LogBox.AppendText(Environment.NewLine)
         ElseIf Command.StartsWith("PD:") Then
             ' Only codes 0 to 7 are described. Any other value leaves Devicestring empty, and the
@@ -417,7 +414,7 @@ Partial Public Class Form1
             If tempString(1) = "5" Then Devicestring = "for DewA + DewB outputs"
             If tempString(1) = "6" Then Devicestring = "for DewA + DewC outputs"
             If tempString(1) = "7" Then Devicestring = "for DewB + DewC outputs"
-            LogBox.AppendText(Date.Now & "Autodew set to: " & "->" & Devicestring)
+            LogBox.AppendText(Date.Now & "Autodew set to: ->" & Devicestring)
             LogBox.AppendText(Environment.NewLine)
 
         End If
@@ -428,7 +425,7 @@ Partial Public Class Form1
 
     Private Sub DewAggrBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DewAggrBar.MouseUp
         Dim resultaggr As MsgBoxResult
-        resultaggr = MsgBox("This is a one-off setting stored in memory and retrieved during controller startup. Do you want to set auto-dew to power level ->" & DewAggrBar.Value & "?" & "    We recommend to set the value to " & "8", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Auto-Dew Heater Aggresiveness")
+        resultaggr = MsgBox("This is a one-off setting stored in memory and retrieved during controller startup. Do you want to set auto-dew to power level ->" & DewAggrBar.Value & "?    We recommend to set the value to 8", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Auto-Dew Heater Aggresiveness")
         If resultaggr = MsgBoxResult.Yes Then
             Try
                 ' & binds looser than +, so the number is computed first. A bar value of 8 sends
@@ -444,7 +441,7 @@ Partial Public Class Form1
     Private Sub DewAggrBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DewAggrBar.Click
         ' The colour switches to dark red from 8 upward, the value the auto-dew prompt recommends.
         If DewAggrBar.Value < 8 Then
-            DewAggrBar.StripAmountColour = System.Drawing.Color.FromArgb(CType(CType(23, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(151, Byte), Integer))
+            DewAggrBar.StripAmountColour = Color.FromArgb(23, 119, 151)
         ElseIf DewAggrBar.Value >= 8 Then
             DewAggrBar.StripAmountColour = Color.DarkRed
             DewAggrBar.Refresh()
@@ -632,7 +629,7 @@ Partial Public Class Form1
 
     Private Sub DewNum2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DewNum2.KeyPress, DewNum1.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 ' Enter copies the numeric value to its own track bar. A value outside the bar's
                 ' range throws and is ignored here.
                 If sender Is DewNum1 Then

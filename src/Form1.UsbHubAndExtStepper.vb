@@ -474,10 +474,10 @@ Partial Public Class Form1
             ' untouched.
             If xs_reverse.CheckState = CheckState.Unchecked Then
                 xs_reverse.CheckState = CheckState.Checked
-                CommandString("XS:8#" & "2", False)
+                CommandString("XS:8#2", False)
             Else
                 xs_reverse.CheckState = CheckState.Unchecked
-                CommandString("XS:8#" & "1", False)
+                CommandString("XS:8#1", False)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Partial Public Class Form1
                 xs_backlash_steps.ToolTipText = "Backlash Compensation is ON: (" + backlash_steps_value + ")"
             End If
         Else
-            CommandString("XS:10#" + "0", False)
+            CommandString("XS:10#0", False)
             xs_backlash_steps.ToolTipText = "Backlash Compensation is OFF"
             xs_backlash_steps.CheckState = CheckState.Unchecked
         End If
@@ -603,10 +603,10 @@ Partial Public Class Form1
             ' SR takes 1 for reversed and 0 for normal, unlike the 2 and 1 used by XS:8.
             If motor_reverse.CheckState = CheckState.Unchecked Then
                 motor_reverse.CheckState = CheckState.Checked
-                CommandString("SR:" & 1, False)
+                CommandString("SR:1", False)
             Else
                 motor_reverse.CheckState = CheckState.Unchecked
-                CommandString("SR:" & 0, False)
+                CommandString("SR:0", False)
             End If
         End If
     End Sub
