@@ -58,7 +58,7 @@ Partial Public Class Form1
             ' changes.
             LedOnOffSwitch1.Toggled = LogInOnOffSwitch.Toggles.Toggled
         Else
-            If LedOnOffSwitch1.Toggled = False Then
+            If LedOnOffSwitch1.Toggled = LogInOnOffSwitch.Toggles.Toggled Then
                 CommandString("PL:1", False)
                 If MessageBox.Show("Remember to keep led on during every connect?", "Store LED setting?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     ' Stored per instance, so each instance keeps its own LED choice.

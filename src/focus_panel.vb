@@ -4,8 +4,8 @@ Imports System.Windows.Forms
 Partial Public Class focus_panel
 
     Private Sub TopButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopButton.Click
-        ' 0 is Unchecked; the check state is toggled here rather than by the button itself.
-        If TopButton.CheckState = 0 Then
+        ' The check state is toggled here rather than by the button itself.
+        If TopButton.CheckState = CheckState.Unchecked Then
             Me.TopMost = True
             TopButton.CheckState = CheckState.Checked
         Else
@@ -15,7 +15,7 @@ Partial Public Class focus_panel
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        If ToolStripButton4.CheckState = 0 Then
+        If ToolStripButton4.CheckState = CheckState.Unchecked Then
             Me.Opacity = 0.7
             ToolStripButton4.CheckState = CheckState.Checked
         Else
