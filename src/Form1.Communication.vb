@@ -60,12 +60,12 @@ Partial Public Class Form1
                 Dim last As Boolean = CM_Get_Child(dChildID, tDevInfoData.DevInst, 0) = 0
                 'Get the name of the device
                 If (sDevID.StartsWith("USB\")) And last Then
-                    Dim dName As String
+                    Dim hardwareID As String
                     Dim buffer(2048) As Byte
                     Dim propertyRegDataType As UInt32 = Nothing
                     iLen = 0
                     SetupDiGetDeviceRegistryProperty(lpInfoSet, tDevInfoData, SetupDiGetDeviceRegistryPropertyEnum.SPDRP_HARDWAREID, IntPtr.Zero, buffer, 2048, iLen)
-                    dName = Encoding.Unicode.GetString(buffer, 0, iLen)
+                    hardwareID = Encoding.Unicode.GetString(buffer, 0, iLen)
                     iLen = 0
 
                     DEVPKEY_Device_BusReportedDeviceDesc = New DEVPROPKEY()
@@ -85,12 +85,12 @@ Partial Public Class Form1
                                                            iLen, _
                                                            0)
 
-                    Dim dName2 As String = If(isValid, Marshal.PtrToStringUni(propertyBuffer), "")
+                    Dim busDescription As String = If(isValid, Marshal.PtrToStringUni(propertyBuffer), "")
                     Marshal.FreeHGlobal(propertyBuffer)
 
-                    If (dName.StartsWith("USB\VID_0403&PID_6015") And dName2.StartsWith("UPBv2")) Then
+                    If (hardwareID.StartsWith("USB\VID_0403&PID_6015") And busDescription.StartsWith("UPBv2")) Then
                         SetupDiDestroyDeviceInfoList(lpInfoSet)
-                        Return dName2
+                        Return busDescription
                     End If
                 End If
 
@@ -433,12 +433,12 @@ Partial Public Class Form1
             ' Define the WMI query for FTDIBUS enumerator.
             Dim query As New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_PnPEntity WHERE  DeviceID LIKE 'FTDIBUS\\VID_0403+PID_6015+%UPB2%'")
 
-            For Each disk As ManagementObject In query.Get()
+            For Each device As ManagementObject In query.Get()
                 ' Find name of the device
-                Dim Name As String = CStr(disk("Name"))
+                Dim Name As String = CStr(device("Name"))
                 Dim start As Integer = Name.IndexOf("(")
                 ' Extract serial number from the Device ID.
-                Dim s As String = CStr(disk("DeviceID"))
+                Dim s As String = CStr(device("DeviceID"))
                 Dim first As Integer = s.IndexOf("5")
                 BTComboBox.Items.Add(s.Substring(first + 2, s.IndexOf("\", first - 2) - first - 2) + " (" + Name.Substring(start + 1, Name.IndexOf(")", start + 1) - start - 1) + ")")
             Next
@@ -502,8 +502,8 @@ Partial Public Class Form1
     End Function
 
     Private Sub UpgradeFirmware()
-        Dim TFMs As New Form3
-        Dim t3 As New Thread(AddressOf TFMs.ShowDialog)
+        Dim upgradeForm As New Form3
+        Dim t3 As New Thread(AddressOf upgradeForm.ShowDialog)
         t3.Start()
     End Sub
 
@@ -515,11 +515,11 @@ Partial Public Class Form1
         Dim update As ThreadStart = Sub()
                                         Try
                                             Dim myWebClient As New WebClient()
-                                            Dim asb As String = myWebClient.DownloadString("http://updates.example/release/upbv2.txt")
+                                            Dim release As String = myWebClient.DownloadString("http://updates.example/release/upbv2.txt")
                                             Dim up As UpdateForm = New UpdateForm()
                                             Dim t2 As New Thread(AddressOf up.ShowDialog)
-                                            up.TextBox1.Text = "A new software release is available for download ->" & asb & ". We strongly suggest to update to the latest release for new bug fixes and features"
-                                            If (Not asb.Contains(My.Application.Info.Version.ToString())) Then
+                                            up.TextBox1.Text = "A new software release is available for download ->" & release & ". We strongly suggest to update to the latest release for new bug fixes and features"
+                                            If (Not release.Contains(My.Application.Info.Version.ToString())) Then
                                                 t2.Start()
                                             End If
 

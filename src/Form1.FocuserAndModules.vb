@@ -350,13 +350,13 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            a = 0
+            slew_distance = 0
             motor_slew_btn.Value = 0
             motor_newpos = True
             motor_curr_val = System.Convert.ToInt32(focus_pos_label.Text)
             motor_new_val = step_goto.Value
-            ' a holds the signed distance of the slew, e.g. going from 1000 to 1500 gives 500.
-            a = motor_new_val - motor_curr_val
+            ' slew_distance holds the signed distance of the slew, e.g. going from 1000 to 1500 gives 500.
+            slew_distance = motor_new_val - motor_curr_val
             motor_run_label.Text = "RUNNING"
             isMovingPic.Visible = True
             motor_run_label.ForeColor = Color.Red

@@ -150,7 +150,7 @@ Partial Public Class Form1
                     Dim buffer_friendly_name(2048) As Byte
                     Dim buffer_manufacturer(2048) As Byte
                     Dim buffer_location(2048) As Byte
-                    Dim DimLocationInfo As String
+                    Dim LocationInfo As String
                     Dim FriendlyName As String
 
                     'Get Port name
@@ -159,7 +159,7 @@ Partial Public Class Form1
                                                      IntPtr.Zero, buffer_location, 2048, size_pid_buffer)
                     ' The registry property call reports its size in bytes, so, unlike the parent
                     ' ID above, this length is used without doubling.
-                    DimLocationInfo = System.Text.Encoding.Unicode.GetString(buffer_location, 0, size_pid_buffer)
+                    LocationInfo = System.Text.Encoding.Unicode.GetString(buffer_location, 0, size_pid_buffer)
 
                     'get friendly name
                     'get device description
@@ -195,28 +195,28 @@ Partial Public Class Form1
                     ' Notice that the value type is UInt32 but the hGlobal is allocated in chars
                     ' so that marshalling back to a Unicode string at the end of this function will
                     ' work correctly.
-                    Dim dim_bus_description_unicode As IntPtr = Marshal.AllocHGlobal(260 * Marshal.SystemDefaultCharSize)
+                    Dim bus_description_unicode As IntPtr = Marshal.AllocHGlobal(260 * Marshal.SystemDefaultCharSize)
                     ' An empty string is left in place for a device that has no such description.
-                    Marshal.WriteInt16(dim_bus_description_unicode, 0)
+                    Marshal.WriteInt16(bus_description_unicode, 0)
 
                     SetupDiGetDeviceProperty(hDevInfo, devInfoData,
                          DEVPKEY_Device_BusReportedDeviceDesc,
                          bus_description_data_type,
-                         dim_bus_description_unicode, 260 * Marshal.SystemDefaultCharSize, size_pid_buffer, 0)
+                         bus_description_unicode, 260 * Marshal.SystemDefaultCharSize, size_pid_buffer, 0)
 
 
-                    'marshals dim_bus_description unmanaged obj into managed one
-                    Dim DimBusDescription = Marshal.PtrToStringUni(dim_bus_description_unicode)
-                    Marshal.FreeHGlobal(dim_bus_description_unicode)
+                    'marshals bus_description unmanaged obj into managed one
+                    Dim BusDescription = Marshal.PtrToStringUni(bus_description_unicode)
+                    Marshal.FreeHGlobal(bus_description_unicode)
 
                     ' A device is shown only if its location names a port, that port is not
                     ' Port_#0001, and its name does not contain "USB Hub". This keeps hub
                     ' controllers themselves out of the list.
-                    If DimLocationInfo.Contains("Port_#") And (Not DimLocationInfo.Contains("Port_#0001")) And (Not FriendlyName.Contains("USB Hub")) Then
+                    If LocationInfo.Contains("Port_#") And (Not LocationInfo.Contains("Port_#0001")) And (Not FriendlyName.Contains("USB Hub")) Then
 
-                        Dim Listing As New ListViewItem(DimBusDescription)
+                        Dim Listing As New ListViewItem(BusDescription)
                         DevicesListView.Items.AddRange(New ListViewItem() {Listing})
-                        Listing.SubItems.Add(DimLocationInfo)
+                        Listing.SubItems.Add(LocationInfo)
 
                     End If
                 End If

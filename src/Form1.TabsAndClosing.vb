@@ -145,13 +145,13 @@ Partial Public Class Form1
         ToolStripSplitButton1.ShowDropDown()
     End Sub
     Private Sub store_tabstatus()
-        Dim temp As String
+        Dim tab_status As String
         ' Stored as a leading "1" followed by one 0/1 digit per menu item, in this fixed order:
         ' USB, focus, power graphs, env graphs, config, ext1, ext2, log. Convert.ToInt16 turns
         ' True into 1. Example: everything shown except the log gives "111111110". Reordering the
         ' terms changes the meaning of values already saved.
-        temp = 1 & Convert.ToInt16(USBToolStripMenuItem.Checked) & Convert.ToInt16(FOcusToolStripMenuItem.Checked) & Convert.ToInt16(PowerGraphsToolStripMenuItem.Checked) & Convert.ToInt16(EnvGraphsToolStripMenuItem.Checked) & Convert.ToInt16(ConfigToolStripMenuItem.Checked) & Convert.ToInt16(Ext1PeripheralsToolStripMenuItem.Checked) & Convert.ToInt16(Ext2PeripheralsToolStripMenuItem.Checked) & Convert.ToInt16(LogToolStripMenuItem.Checked)
-        SaveSetting("Pegasus", instance, "tab_status", temp)
+        tab_status = 1 & Convert.ToInt16(USBToolStripMenuItem.Checked) & Convert.ToInt16(FOcusToolStripMenuItem.Checked) & Convert.ToInt16(PowerGraphsToolStripMenuItem.Checked) & Convert.ToInt16(EnvGraphsToolStripMenuItem.Checked) & Convert.ToInt16(ConfigToolStripMenuItem.Checked) & Convert.ToInt16(Ext1PeripheralsToolStripMenuItem.Checked) & Convert.ToInt16(Ext2PeripheralsToolStripMenuItem.Checked) & Convert.ToInt16(LogToolStripMenuItem.Checked)
+        SaveSetting("Pegasus", instance, "tab_status", tab_status)
     End Sub
 
     Private Sub ResetTabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetTabsToolStripMenuItem.Click
@@ -237,7 +237,7 @@ Partial Public Class Form1
                 Dim requiredSize As Integer = 0
                 Dim pnpParent As UInteger = 0
                 Dim pnpChild As UInteger = 0
-                Dim Unicodestr, deviceDescriptionString As String
+                Dim locationString, deviceDescriptionString As String
                 Dim deviceInstanceIDString As String = ""
                 DeviceInfoData.CbSize = Marshal.SizeOf(DeviceInfoData)
 
@@ -280,7 +280,7 @@ Partial Public Class Form1
 
                     ' Here requiredSize comes from SetupDiGetDeviceRegistryProperty in bytes, so
                     ' it is passed to GetString without doubling.
-                    Unicodestr = System.Text.Encoding.Unicode.GetString(Buffer3, 0, requiredSize)
+                    locationString = System.Text.Encoding.Unicode.GetString(Buffer3, 0, requiredSize)
 
                     requiredSize = 0
 
@@ -319,12 +319,12 @@ Partial Public Class Form1
                     Dim sBusReportedDeviceDesc As String = Marshal.PtrToStringUni(psReported)
                     Marshal.FreeHGlobal(psReported)
                     'if the location contains Port_#0001 then skip. Port_#+number is used to uniquely define multiple ftdi chips connected at the same time 
-                    If (Unicodestr.Contains("Port_#") And Not Unicodestr.Contains("Port_#0001")) And (Not deviceDescriptionString.Contains("USB Hub")) Then
+                    If (locationString.Contains("Port_#") And Not locationString.Contains("Port_#0001")) And (Not deviceDescriptionString.Contains("USB Hub")) Then
                         ' The bus-reported name is the item text and the location string becomes
                         ' the second column.
-                        Dim lvtiHe As New System.Windows.Forms.ListViewItem(sBusReportedDeviceDesc)
-                        Invoke(New DelegateInvoke(Sub() DevicesListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {lvtiHe})))
-                        Invoke(New DelegateInvoke(Sub() lvtiHe.SubItems.Add(Unicodestr)))
+                        Dim listing As New System.Windows.Forms.ListViewItem(sBusReportedDeviceDesc)
+                        Invoke(New DelegateInvoke(Sub() DevicesListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {listing})))
+                        Invoke(New DelegateInvoke(Sub() listing.SubItems.Add(locationString)))
 
                     End If
 

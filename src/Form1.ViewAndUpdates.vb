@@ -13,18 +13,19 @@ Partial Public Class Form1
 
     Private Sub focus_pos_label_TextChanged(sender As Object, e As EventArgs) Handles focus_pos_label.TextChanged
 
-        ' Progress is 100 minus the remaining distance as a percent of a. With motor_new_val 1000,
-        ' a position of 750 and a of 1000, c is 250 and g is 75. If a is 0, the division gives
-        ' infinity or NaN and the Integer assignment throws.
+        ' Progress is 100 minus the remaining distance as a percent of slew_distance. With
+        ' motor_new_val 1000, a position of 750 and slew_distance 1000, remaining is 250 and
+        ' progress is 75. If slew_distance is 0, the division gives infinity or NaN and the Integer
+        ' assignment throws.
         If (motor_newpos = True) Then
-            Dim k As Integer
-            Dim c As Double
-            Dim g As Integer
+            Dim position As Integer
+            Dim remaining As Double
+            Dim progress As Integer
             ' Throws if the text is not a whole number.
-            k = Convert.ToInt32(focus_pos_label.Text)
-            c = (motor_new_val - k)
-            g = 100 - (100 * (c / a))
-            motor_slew_btn.Value = g
+            position = Convert.ToInt32(focus_pos_label.Text)
+            remaining = (motor_new_val - position)
+            progress = 100 - (100 * (remaining / slew_distance))
+            motor_slew_btn.Value = progress
             ' Tracking stops only when the position lands exactly on the target, which gives 100.
             ' The bar is then reset for the next move.
             If motor_slew_btn.Value = 100 Then

@@ -10,7 +10,7 @@ Imports System.Net.Sockets
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private notCon, motor_curr_val, motor_new_val, a As Integer
+    Private notCon, motor_curr_val, motor_new_val, slew_distance As Integer
     Private motor_newpos, isConnected, JustConnected, ready_for_upgrade As Boolean
     ''' <summary>
     ''' These are Shared, so all Form1 instances read and write the same values, and other classes
